@@ -1,0 +1,50 @@
+Partial Class frmEntradaPedido
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents frDatosProducto As Panel
+    Friend WithEvents txtPedido As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents txtUnidades As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents cmdAceptar As Button
+    Friend WithEvents txtCoste As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents frPedidos As Panel
+    Friend WithEvents gridPedidos As DataGridView
+    Friend WithEvents Label24 As Label
+    Friend WithEvents frProveedores As Panel
+    Friend WithEvents panelProveedor As PanelTactil.PanelTactil
+    Friend WithEvents Label3 As Label
+    Friend WithEvents picBuscaProveedor As PictureBox
+    Friend WithEvents picNuevoProveedor As PictureBox
+    Friend WithEvents fr_botones As Panel
+    Friend WithEvents cmdAyuda As Button
+    Friend WithEvents cmd_Salir As Button
+    Friend WithEvents fr_cabecera As Panel
+    Friend WithEvents lblTitulo As Label
+    Friend WithEvents txtEntrega As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents lblNomProducto As Label
+    Friend WithEvents txtObservaciones As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents cmdImprimir As Button
+    Friend WithEvents cmdCerrarPedido As Button
+    Friend WithEvents frDetallesPedido As Panel
+    Friend WithEvents gridDetallesPedido As DataGridView
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents tmrBajaDatosProd As Timer
+    Friend WithEvents Label7 As Label
+    Friend WithEvents tmrSubeDetallesPedido As Timer
+    Friend WithEvents frEntrada As Panel
+    Friend WithEvents gridEntrada As DataGridView
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents txtCodProducto As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents cmdSinPedido As Button
+    Friend WithEvents tmrResaltoProveedor As Timer
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmPagosPendientes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents frPago As System.Windows.Forms.Panel
+    Friend WithEvents cmdCancelar As System.Windows.Forms.Button
+    Friend WithEvents txtImporte As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lblTituloPagos As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents gridHistorico As System.Windows.Forms.DataGridView
+    Friend WithEvents dtpHasta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDesde As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents fr_botones As System.Windows.Forms.Panel
+    Friend WithEvents cmd_Ayuda As System.Windows.Forms.Button
+    Friend WithEvents cmd_Salir As System.Windows.Forms.Button
+    Friend WithEvents fr_cabecera As System.Windows.Forms.Panel
+    Friend WithEvents lblTitulo As System.Windows.Forms.Label
+    Friend WithEvents codProveedor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cbFPago As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents dtpFecha As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cbBancos As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdAceptar As System.Windows.Forms.Button
+    Friend WithEvents tmrPago As System.Windows.Forms.Timer
+    Friend WithEvents cmdImprimir As System.Windows.Forms.Button
+    Friend WithEvents frGridPagos As System.Windows.Forms.Panel
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents gridPagos As System.Windows.Forms.DataGridView
+    Friend WithEvents FPago As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BancoPago As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents codBanco As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FormaPago As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents codFPago As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ImportePago As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents numpago As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents cmdSalirPago As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents gridRemesa As System.Windows.Forms.DataGridView
+    Friend WithEvents cmdHistorialRemesas As System.Windows.Forms.Button
+    Friend WithEvents cmdNuevaRemesa As System.Windows.Forms.Button
+    Friend WithEvents lblNumRemesa As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Pedido As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Ver As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents Fecha As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Entrega As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

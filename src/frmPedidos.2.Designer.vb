@@ -1,0 +1,53 @@
+Partial Class frmPedidos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents fr_botones As Panel
+    Friend WithEvents cmdAyuda As Button
+    Friend WithEvents cmd_Salir As Button
+    Friend WithEvents fr_cabecera As Panel
+    Friend WithEvents lblTitulo As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents frProveedores As Panel
+    Friend WithEvents panelProveedor As PanelTactil.PanelTactil
+    Friend WithEvents Label3 As Label
+    Friend WithEvents picBuscaProveedor As PictureBox
+    Friend WithEvents picNuevoProveedor As PictureBox
+    Friend WithEvents frDatosProducto As Panel
+    Friend WithEvents txtUnidades As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents lblStockActual As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents lblUltPedido As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents txtCoste As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents lblFechaUltPedido As Label
+    Friend WithEvents lblUltCoste As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents gridOtrosProveedores As DataGridView
+    Friend WithEvents lblNomProducto As Label
+    Friend WithEvents txtTotal As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents frDetallesPedido As Panel
+    Friend WithEvents gridPedido As DataGridView
+    Friend WithEvents Label1 As Label
+    Friend WithEvents frProductos As Panel
+    Friend WithEvents gridProductos As DataGridView
+    Friend WithEvents Label24 As Label
+    Friend WithEvents cmdImprimir As Button
+    Friend WithEvents cmdEnviar As Button
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents lblTotal As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents cmdPedir As Button
+    Friend WithEvents lblNumPedido As Label
+    Friend WithEvents lblNomProveedor As Label
+    Friend WithEvents txtImpuesto As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents txtNeto As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents txtBuscaNombre As TextBox
+    Friend WithEvents PictureBox1 As PictureBox
+End Class
