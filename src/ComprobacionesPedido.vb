@@ -13,11 +13,18 @@ Public Module ComprobacionesPedido
 
     'Una línea se pide con unidades mayores que cero; si no, lo dice y devuelve False
     Public Function comprobarUnidades(ByVal unidades As String) As Boolean
-        If Val(unidades) <= 0 Then
+        If aNumero(unidades) <= 0 Then
             MsgBox("Indique las unidades que quiere pedir.", MsgBoxStyle.Exclamation, TITLE_APP)
             Return False
         End If
         Return True
+    End Function
+
+    'El número que hay en una caja de texto, con la coma decimal del sistema; vacía o no numérica vale 0
+    Public Function aNumero(ByVal texto As String) As Double
+        Dim numero As Double
+        Double.TryParse(texto, numero)
+        Return numero
     End Function
 
 End Module

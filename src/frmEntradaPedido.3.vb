@@ -23,17 +23,17 @@ Partial Public Class frmEntradaPedido
         LoadProveedorPanels()
         LoadPedidosGrid()
         ClearEntryFields()
-        ' When a value was passed in, this loads that supplier and selects the grid row whose
-        ' codPedido matches, as if the row were clicked.
+        ' When an order number was passed in, this shows every supplier's orders and selects the
+        ' grid row whose codPedido matches, as if the row were clicked.
         If _longValueOne > 0 Then
 
-            _currentSupplier = LoadSupplier(_longValueOne)
             RefreshProveedorView()
 
             For Each dgvrow As DataGridViewRow In gridPedidos.Rows
                 If dgvrow.Cells("codPedido").Value = _longValueOne Then
                     ' Reuses the click handler. That handler reads CurrentRow, not the row index
-                    ' in these event args.
+                    ' in these event args, so the row is made current first.
+                    gridPedidos.CurrentCell = dgvrow.Cells("codPedido")
                     Me.SelectPedido(gridPedidos, New DataGridViewCellEventArgs(0, dgvrow.Index))
                     Exit For
                 End If

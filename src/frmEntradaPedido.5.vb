@@ -51,10 +51,10 @@ Partial Public Class frmEntradaPedido
     End Sub
 
     ''' <summary>
-    ''' Acts only while the details grid has no current row and ValidateEntryInput passes.
+    ''' Acts only on the details grid's current line, and only when ValidateEntryInput passes.
     ''' </summary>
     Private Sub ConfirmEntry(sender As Object, e As EventArgs) Handles cmdAceptar.Click
-        If gridDetallesPedido.CurrentRow Is Nothing Then
+        If gridDetallesPedido.CurrentRow IsNot Nothing Then
             If ValidateEntryInput() Then
                 Dim lEntradaOk As Boolean = 1
                 ' An order id of 0 means no order exists yet. The first confirmed line creates the

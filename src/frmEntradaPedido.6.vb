@@ -32,7 +32,7 @@ Partial Public Class frmEntradaPedido
             loc.Y = Panel1.Top + frEntrada.Top + margen + margenY
             loc.X = Panel1.Left + frEntrada.Left + margen
 
-            Dim frmElimEntrada As New frmEliminarEntrada(gridEntrada.Rows(e.RowIndex).Cells("cod_articulo").Value, frEntrada.Size, loc)
+            Dim frmElimEntrada As New frmEliminarEntrada(gridEntrada.Rows(e.RowIndex).Cells("Codigo").Value, frEntrada.Size, loc)
 
             If frmElimEntrada.ShowDialog() = vbOK Then
                 ' Row values are read before RemoveGridRow, because afterwards e.RowIndex points
@@ -121,7 +121,7 @@ Partial Public Class frmEntradaPedido
     Private Function GetNextSequence() As Long
         Dim ultEntrada As Long = 0
 
-        Dim sql As String = "SELECT MAX(" & Tablas.EntradaMercancia.num_entrada & ") FROM " & Tablas.EntradaMercancia.nombreTabla
+        Dim sql As String = "SELECT COALESCE(MAX(" & Tablas.EntradaMercancia.num_entrada & "), 0) AS id FROM " & Tablas.EntradaMercancia.nombreTabla
         Dim dr As DataTableReader = _database.ConsultaBD_DataTableReader(sql)
 
         If dr.Read Then

@@ -65,7 +65,7 @@ Partial Public Class frmPagosPendientes
 
     Private Sub LoadPayments()
         Dim cons As String
-        cons = "SELECT ra.IdPago, p.IdPedido, c.Nombre, p.FchPedido, p.IdCliente," _
+        cons = "SELECT rp.IdPago, p.IdPedido, c.Nombre, p.FchPedido, p.IdCliente," _
                & "rp.Importe, rp.DetallePago " _
                & "FROM Remesas_Pagos rp " _
                & "INNER JOIN Pagos p ON rp.IdPago = p.idPago INNER JOIN Clientes c ON p.idCliente = c.CodCliente " _

@@ -171,9 +171,10 @@ Partial Public Class frmPedidos
             ' Client and store filters are added only when their IDs are above zero.
             qry = qry & " WHERE (RelClientesProv.idCliente = " & _database.idCliente
             If _database.tienda > 0 Then qry = qry & " AND RelClientesProv.idTienda = " & _database.tienda
+            qry = qry & ")"
         End If
 
-        qry = qry & ") ORDER BY Prov.Nombre"
+        qry = qry & " ORDER BY Prov.Nombre"
 
         Dim reader As DataTableReader = _database.ConsultaBD_DataTableReader(qry)
 
@@ -235,9 +236,9 @@ Partial Public Class frmPedidos
 
         ' Products are limited to the current client, and to its store when one is set.
         If _database.idCliente > 0 Then
-            qry = qry & " AND p.idCliente = " & _database.idCliente & "" & _database.idCliente
+            qry = qry & " AND p.idCliente = " & _database.idCliente
             If _database.tienda > 0 Then
-                qry = qry & " AND p.idTienda = " & _database.tienda & "" & _database.tienda
+                qry = qry & " AND p.idTienda = " & _database.tienda
             End If
         End If
 
@@ -248,10 +249,10 @@ Partial Public Class frmPedidos
         qry = "SELECT *, NULL AS loc1, NULL AS loc2, NULL AS loc3 FROM ProductosNuevos WHERE (Proveedor = " & idProveedor
 
         If _database.idCliente > 0 Then
-            qry = qry & " AND idCliente = " & _database.idCliente & "" & _database.idCliente & "" & _database.idCliente
+            qry = qry & " AND idCliente = " & _database.idCliente
 
             If _database.tienda > 0 Then
-                qry = qry & " AND idTienda = " & _database.tienda & "" & _database.tienda & "" & _database.idCliente
+                qry = qry & " AND idTienda = " & _database.tienda
             End If
 
         End If

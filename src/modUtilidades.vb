@@ -16,19 +16,43 @@ Public Module modUtilidades
     'El usuario que ha entrado en el programa, según la configuración
     Public usuarioActual As String = Configuration.ConfigurationManager.AppSettings("Usuario")
 
+    'Lee una consulta nueva con sus valores como parámetros (@p0, @p1...)
+    Public Function ConsultarSQL(ByVal bd As ConexionBD.ConexionBD, ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
+        Dim tabla As New DataTable
+        Using cmd As Common.DbCommand = CrearComando(bd, sql, valores), lector As Common.DbDataReader = cmd.ExecuteReader()
+            tabla.Load(lector)
+        End Using
+        Return tabla
+    End Function
+
     'Ejecuta una sentencia nueva con sus valores como parámetros (@p0, @p1...) y devuelve las filas tocadas
     Public Function EjecutarSQL(ByVal bd As ConexionBD.ConexionBD, ByVal sql As String, ByVal ParamArray valores() As Object) As Integer
-        Using cmd As Common.DbCommand = bd.conexion.CreateCommand()
-            cmd.CommandText = sql
-            For i As Integer = 0 To valores.Length - 1
-                Dim p As Common.DbParameter = cmd.CreateParameter()
-                p.ParameterName = "@p" & i
-                p.Value = valores(i)
-                cmd.Parameters.Add(p)
-            Next
+        Using cmd As Common.DbCommand = CrearComando(bd, sql, valores)
             Return cmd.ExecuteNonQuery()
         End Using
     End Function
+
+    Private Function CrearComando(ByVal bd As ConexionBD.ConexionBD, ByVal sql As String, ByVal valores() As Object) As Common.DbCommand
+        Dim cmd As Common.DbCommand = bd.conexion.CreateCommand()
+        cmd.CommandText = sql
+        For i As Integer = 0 To valores.Length - 1
+            Dim p As Common.DbParameter = cmd.CreateParameter()
+            p.ParameterName = "@p" & i
+            p.Value = valores(i)
+            cmd.Parameters.Add(p)
+        Next
+        Return cmd
+    End Function
+
+    'Abre el fichero de ayuda de la pantalla (su título sin " - ", en minúsculas, .pdf) o dice dónde lo ha buscado
+    Public Sub AbrirAyuda(ByVal titulo As String)
+        Dim fichero As String = LCase(Replace(titulo, " - ", "", 1, -1, CompareMethod.Binary)) & ".pdf"
+        If IO.File.Exists(Application.StartupPath & LOCAL_AYUDA_10 & fichero) Then
+            System.Diagnostics.Process.Start(Application.StartupPath & LOCAL_AYUDA_10 & fichero)
+        Else
+            MsgBox("No se encuentra el fichero " & fichero & " en el directorio " & Application.StartupPath & LOCAL_AYUDA_10, MsgBoxStyle.Information, TITLE_APP)
+        End If
+    End Sub
 
 End Module
 

@@ -10,7 +10,7 @@ CREATE TABLE proveedores (
     notaPedido TEXT,
     idcliente INTEGER NOT NULL DEFAULT 0,
     tienda INTEGER NOT NULL DEFAULT 0,
-    tienepagosparciales INTEGER NOT NULL DEFAULT 1,
+    tienepagosparciales BOOLEAN NOT NULL DEFAULT 1,
     codProveedor INTEGER GENERATED ALWAYS AS (id),
     nomProveedor TEXT GENERATED ALWAYS AS (nombre)
 );
@@ -30,7 +30,7 @@ CREATE TABLE Productos (
     precioVenta REAL NOT NULL DEFAULT 0,
     stock REAL NOT NULL DEFAULT 0,
     pedidoMin REAL NOT NULL DEFAULT 0,
-    loc1 TEXT, loc2 TEXT, loc3 TEXT,
+    loc1, loc2, loc3,
     imagenProducto BLOB,
     Proveedor INTEGER,
     Categoria INTEGER,
@@ -72,8 +72,8 @@ CREATE TABLE pedidos (
     importePendientePago REAL NOT NULL DEFAULT 0,
     fechapago DATE,
     importepagado REAL NOT NULL DEFAULT 0,
-    pagado INTEGER NOT NULL DEFAULT 0,
-    tienepagoparcial INTEGER NOT NULL DEFAULT 0,
+    pagado BOOLEAN NOT NULL DEFAULT 0,
+    tienepagoparcial BOOLEAN NOT NULL DEFAULT 0,
     estado INTEGER NOT NULL DEFAULT 0,
     recibido REAL NOT NULL DEFAULT 0,
     enviado INTEGER NOT NULL DEFAULT 0,

@@ -45,10 +45,8 @@ Namespace ConexionBD
         Public Function ConsultaBD_DataTable(ByVal sql As String) As DataTable
             Dim tabla As New DataTable
             Try
-                Using cmd As New SqliteCommand(sql, _sqlite)
-                    Using lector = cmd.ExecuteReader()
-                        tabla.Load(lector)
-                    End Using
+                Using adaptador As New SqliteDataAdapter(sql, _sqlite)
+                    adaptador.Fill(tabla)
                 End Using
             Catch ex As Exception
                 Informar(sql, ex)
@@ -99,7 +97,7 @@ Namespace ConexionBD
             Using cmd As New SqliteCommand("SELECT direccion FROM proveedores WHERE id = @id", _sqlite)
                 cmd.Parameters.AddWithValue("@id", codProveedor)
                 Dim r = cmd.ExecuteScalar()
-                Return IIf(r Is Nothing OrElse IsDBNull(r), "", CStr(r))
+                Return If(r Is Nothing OrElse IsDBNull(r), "", CStr(r))
             End Using
         End Function
 

@@ -85,7 +85,7 @@ Module OrderReportHelper
             ' If even that name already exists, the whole generation, sending and marking step is
             ' skipped.
             If IO.File.Exists(sPathFichero) = False Then
-                Dim r As New Pedidos.MostrarReport(tamEsp, lugarEspera)
+                Dim r As New Pedidos.MostrarReport(lugarEspera, tamEsp)
                 r.ImprimirPedido(conectBD, mCabecera, proveedor.nombre, GetOrderNote(conectBD, proveedor.codigo), Date.Now, False.ToString, False, sPathFichero)
                 Dim n As Long = 0
                 While n < ConstantThree And Not IO.File.Exists(sPathFichero)

@@ -1,0 +1,71 @@
+' frmPagosPendientes: the orders still to pay and the remittance batches, from the program's start.
+Public Class PagosTests
+    Implements IDisposable
+
+    Private ReadOnly bd As ConexionBD.ConexionBD = NuevaBD()
+    Private f As frmPagosPendientes
+
+    Public Sub New()
+        Dim hoy As String = Date.Today.ToString("yyyy-MM-dd")
+        For Each sql As String In {
+            "INSERT INTO pedidos (id, fecha, proveedor, neto, iva, precio) VALUES (7, '" & Date.Today.AddDays(-3).ToString("yyyy-MM-dd") & "', 1, 100, 21, 121)",
+            "INSERT INTO pedidos (id, fecha, proveedor, neto, iva, precio, importepagado, tienepagoparcial) VALUES (8, '" & hoy & "', 1, 50, 5, 55, 20, 1)",
+            "INSERT INTO pedidos (id, fecha, proveedor, neto, iva, precio, pagado) VALUES (9, '" & hoy & "', 1, 80, 8, 88, 1)",
+            "INSERT INTO pedidos (id, fecha, proveedor, neto, iva, precio) VALUES (10, '" & Date.Today.AddMonths(-7).ToString("yyyy-MM-dd") & "', 1, 30, 3, 33)",
+            "INSERT INTO RemesasAbonos (IdRemesa, FechaCierre) VALUES (2, '2026-11-30')",
+            "INSERT INTO RemesasAbonos (IdRemesa) VALUES (3)",
+            "INSERT INTO Clientes VALUES (1, 'Harinas del Sur', 0)",
+            "INSERT INTO Pagos (idPago, IdPedido, FchPedido, IdCliente) VALUES (1, 7, '" & hoy & "', 1)",
+            "INSERT INTO Pagos (idPago, IdPedido, FchPedido, IdCliente) VALUES (2, 8, '" & hoy & "', 1)",
+            "INSERT INTO Remesas_Pagos VALUES (3, 1, 1, 50, 'Pago 1')",
+            "INSERT INTO Remesas_Pagos VALUES (3, 2, 1, 20, 'Pago 2')",
+            "INSERT INTO Remesas_Pagos VALUES (2, 1, 1, 15, 'Pago antiguo')"}
+            bd.Insert_BD_Local("", sql, "")
+        Next
+        f = Abrir("pagos", bd)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CerrarTodo()
+    End Sub
+
+    Private Function Pedidos() As Long()
+        Return f.gridHistorico.Rows.Cast(Of DataGridViewRow).Select(Function(r) CLng(r.Cells(NOMBRE_COLUMNA_PEDIDOS.ID).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SeAbreConLosPedidosPorPagarYLaRemesaAbierta()
+        Assert.Equal({8L, 7L}, Pedidos())
+        Assert.Equal(Color.LightPink, f.gridHistorico.Rows(0).Cells(NOMBRE_COLUMNA_PEDIDOS.FECHA_PAGO).Style.BackColor)
+        Assert.Equal(1, f.cbBancos.Items.Count)
+        Assert.Equal(1, f.cbFPago.Items.Count)
+        Assert.Equal("3", f.lblNumRemesa.Text)
+        Assert.Equal(2, f.gridRemesa.Rows.Count)
+        Assert.Equal(FormatNumber(70, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.lblTotalRemesa.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CompactarDejaLosPagosParcialesSinFechaYVuelve()
+        Pulsar(f.Button4)
+        Assert.Equal("Descompactar", f.Button4.Text)
+        Pulsar(f.Button4)
+        Assert.Equal({8L}, Pedidos())
+        Pulsar(f.Button4)
+        Assert.Equal({8L, 7L}, Pedidos())
+    End Sub
+
+    <Fact>
+    Public Sub NuevaRemesaPasaAlSiguienteNumeroSinPagos()
+        Pulsar(f.cmdNuevaRemesa)
+        Assert.Equal("4", f.lblNumRemesa.Text)
+        Assert.Equal(0, f.gridRemesa.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SalirCierraYLaSiguienteInstanciaEsNueva()
+        Pulsar(f.cmd_Salir)
+        Assert.False(f.Visible)
+        Assert.NotSame(f, frmPagosPendientes.Instance(bd, Utilidades(bd)))
+    End Sub
+
+End Class

@@ -1,0 +1,120 @@
+' frmPedidos: each job of the purchase-order screen, from the program's start.
+Public Class PedidosTests
+    Implements IDisposable
+
+    Private ReadOnly bd As ConexionBD.ConexionBD = NuevaBD()
+    Private ReadOnly f As frmPedidos = Abrir("pedidos", bd)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CerrarTodo()
+    End Sub
+
+    ' Supplier chosen, "Harina de trigo" clicked, 4 units at 2.5 asked for.
+    Private Sub PedirHarina()
+        PulsarProveedor(f.panelProveedor, "Harinas del Sur")
+        ClicCelda(f.gridProductos, FLD_PROD_DESCRIPCION, 1)
+        f.txtUnidades.Text = ""
+        Teclear(f.txtUnidades, "4")
+        Pulsar(f.cmdPedir)
+    End Sub
+
+    <Fact>
+    Public Sub SeAbreConLosProveedoresDelCliente()
+        Dim botones = Todos(Of PanelTactil.ObjetoPanel)(f.panelProveedor)
+        Assert.Equal({"Harinas del Sur"}, botones.Select(Function(b) CType(b.Valor, Proveedor).nombre).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ElProveedorElegidoMuestraSusProductos()
+        PulsarProveedor(f.panelProveedor, "Harinas del Sur")
+        Assert.Equal("Harinas del Sur", f.lblNomProveedor.Text)
+        Assert.Equal(2, f.gridProductos.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LasBusquedasEstrechanLaListaDeProductos()
+        PulsarProveedor(f.panelProveedor, "Harinas del Sur")
+        f.txtBuscaNombre.Text = "maíz"
+        Assert.Equal({"Harina de maíz"}, f.gridProductos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(FLD_PROD_DESCRIPCION).Value.ToString).ToArray())
+        f.txtBuscaNombre.Text = ""
+        f.txtBuscaCodigo.Text = "0001"
+        Assert.Equal("Harina de trigo", f.gridProductos.Rows(0).Cells(FLD_PROD_DESCRIPCION).Value)
+        Assert.Equal(1, f.gridProductos.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnProductoPedidoSumaSuLineaYSusTotales()
+        PulsarProveedor(f.panelProveedor, "Harinas del Sur")
+        ClicCelda(f.gridProductos, FLD_PROD_DESCRIPCION, 1)
+        Assert.Equal("Harina de trigo", f.lblNomProducto.Text)
+        Assert.Equal("10", f.lblStockActual.Text)
+        f.txtUnidades.Text = ""
+        Teclear(f.txtUnidades, "4x")
+        Assert.Equal("4", f.txtUnidades.Text)
+        Assert.Equal(FormatNumber(10, 2), f.lblTotal.Text)
+        Pulsar(f.cmdPedir)
+        Assert.Equal(1, f.gridPedido.Rows.Count)
+        Assert.Equal(FormatNumber(10, 2), f.txtNeto.Text)
+        Assert.Equal(FormatNumber(1, 2), f.txtImpuesto.Text)
+        Assert.Equal(FormatNumber(11, 2), f.txtTotal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UnaLineaPulsadaSaleDelPedido()
+        PedirHarina()
+        ClicCelda(f.gridPedido, "Producto", 0)
+        Assert.Equal(0, f.gridPedido.Rows.Count)
+        Assert.Equal(FormatNumber(0, 2), f.txtTotal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub GrabarGuardaElPedidoDondeLoLeenLasOtrasPantallas()
+        PedirHarina()
+        Pulsar(f.cmdGrabarPedido)
+        Dim id As Long = Consultar(bd, "SELECT id FROM pedidos")
+        Assert.Equal(CStr(id), f.lblNumPedido.Text)
+        Assert.Equal(11.0, Consultar(bd, "SELECT precio FROM pedidos"))
+        Assert.Equal(4.0, Consultar(bd, "SELECT cantidad FROM lineasPedido WHERE pedido = " & id))
+
+        Dim entrada As frmEntradaPedido = Abrir("entrada", bd)
+        Assert.Equal(id, CLng(entrada.gridPedidos.Rows(0).Cells("codPedido").Value))
+        Dim pagos As frmPagosPendientes = Abrir("pagos", bd)
+        Assert.Equal(id, CLng(pagos.gridHistorico.Rows(0).Cells(NOMBRE_COLUMNA_PEDIDOS.ID).Value))
+    End Sub
+
+    <Fact>
+    Public Sub CancelarYNuevoEmpiezanOtroPedido()
+        PedirHarina()
+        Pulsar(f.cmdCancelarPedido)
+        Assert.Equal(0, f.gridPedido.Rows.Count)
+        PedirHarina()
+        Pulsar(f.cmdGrabarPedido)
+        Assert.True(f.cmdNuevoPedido.Visible)
+        Pulsar(f.cmdNuevoPedido)
+        Assert.Equal("Sin Pedido", f.lblNumPedido.Text)
+        Assert.Equal(0, f.gridPedido.Rows.Count)
+        Assert.Equal(1L, Consultar(bd, "SELECT COUNT(*) FROM pedidos"))
+    End Sub
+
+    <Fact>
+    Public Sub UnPedidoAbiertoPorNumeroSePuedeCambiarYGrabar()
+        PedirHarina()
+        Pulsar(f.cmdGrabarPedido)
+        Dim id As Long = Consultar(bd, "SELECT id FROM pedidos")
+        Dim g As New frmPedidos(bd, Utilidades(bd), Permisos(), id)
+        g.Show()
+        Esperar()
+        Assert.Equal("Harinas del Sur", g.lblNomProveedor.Text)
+        Assert.Equal(1, g.gridPedido.Rows.Count)
+        Assert.Equal(FormatNumber(11, 2), g.txtTotal.Text)
+        ClicCelda(g.gridProductos, FLD_PROD_DESCRIPCION, 0)
+        g.txtUnidades.Text = "2"
+        Pulsar(g.cmdPedir)
+        ClicCelda(g.gridPedido, "Producto", 0)
+        Pulsar(g.cmdGrabarPedido)
+        Assert.Equal(1L, Consultar(bd, "SELECT COUNT(*) FROM pedidos"))
+        Assert.Equal(2L, Consultar(bd, "SELECT producto FROM lineasPedido WHERE pedido = " & id))
+        Assert.Equal(6.6, Consultar(bd, "SELECT precio FROM pedidos"), 6)
+    End Sub
+
+End Class
