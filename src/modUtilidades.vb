@@ -3,7 +3,7 @@ Public Module modUtilidades
 
     Public Const STRING_VACIO As String = ""
     Public Const STRING_CERO As String = "0"
-    Public Const GRID_VACIO As Integer = 0
+    Public Const GRID_VACIO As Integer = -1
     Public Const IS_TRUE_INTEGER As Integer = 1
     Public Const GAP_PANELES As Integer = 6
     Public Const ID_PEDIDO_NULO As Long = MyGlobals.Enums.ID_PEDIDO_NULO

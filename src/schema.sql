@@ -70,7 +70,7 @@ CREATE TABLE pedidos (
     iva REAL NOT NULL DEFAULT 0,
     precio REAL NOT NULL DEFAULT 0,
     importePendientePago REAL NOT NULL DEFAULT 0,
-    fechapago DATE,
+    fechapago BOOLEAN NOT NULL DEFAULT 0,
     importepagado REAL NOT NULL DEFAULT 0,
     pagado BOOLEAN NOT NULL DEFAULT 0,
     tienepagoparcial BOOLEAN NOT NULL DEFAULT 0,
