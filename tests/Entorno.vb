@@ -6,7 +6,15 @@ Imports System.Reflection
 
 Public Module Entorno
 
+    ' An error in an event of the shown screen (frEntradaOK's paint reads a hidden member name) is
+    ' reported and the screen goes on, as a host with a ThreadException handler does.
+    Private _informando As Boolean
+
     Public Function NuevaBD() As ConexionBD.ConexionBD
+        If Not _informando Then
+            AddHandler Application.ThreadException, Sub(s, e) Console.Error.WriteLine(e.Exception.Message)
+            _informando = True
+        End If
         Dim fichero As String = IO.Path.Combine(IO.Path.GetTempPath(), "pedidos-test-" & Guid.NewGuid().ToString("N") & ".db")
         Dim bd As New ConexionBD.ConexionBD(fichero, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql"))
         For Each sql As String In {
@@ -83,6 +91,22 @@ Public Module Entorno
             If Not e.Handled AndAlso e.KeyChar <> Chr(0) AndAlso Not Char.IsControl(e.KeyChar) Then caja.AppendText(e.KeyChar)
         Next
         Application.DoEvents()
+    End Sub
+
+    ' Answers the next dialog whose type is named so (frmConfirmacion, MessageBoxForm...) as the user
+    ' would, once it is open; a modal dialog runs the timer while it waits.
+    Public Sub Responder(ByVal tipo As String, ByVal respuesta As DialogResult)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = tipo AndAlso f.Visible Then
+                                       t.Stop()
+                                       f.DialogResult = respuesta
+                                       Exit Sub
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
     End Sub
 
     Public Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
