@@ -657,7 +657,7 @@ Partial Class frmPagosPendientes
         Me.ImporteRemesa.DefaultCellStyle = DataGridViewCellStyle8
         Me.ImporteRemesa.FillWeight = 50.0!
         Me.ImporteRemesa.HeaderText = "Importe"
-        Me.ImporteRemesa.Name = "ImporteRemesa"
+        Me.ImporteRemesa.Name = "Importe"
         Me.ImporteRemesa.ReadOnly = True
         '
         'numpagoRemesa

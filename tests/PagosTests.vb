@@ -55,6 +55,35 @@ Public Class PagosTests
     End Sub
 
     <Fact>
+    Public Sub LaCeldaDeImprimirMuestraElInformeDelPedido()
+        ClicCelda(f.gridHistorico, NOMBRE_COLUMNA_PEDIDOS.IMPRIMIR, 0)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(v) v.Text = "Vista previa")
+    End Sub
+
+    <Fact>
+    Public Sub ImprimirMuestraElInformeDeLaRemesa()
+        Pulsar(f.cmdImprimir)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(v) v.Text = "Vista previa")
+    End Sub
+
+    <Fact>
+    Public Sub ElHistorialMuestraLasRemesasCerradas()
+        Pulsar(f.cmdHistorialRemesas)
+        Dim h = Abierto(Of frmHistoricoRemesas)()
+        Dim remesas = Todos(Of DataGridView)(h)(0)
+        Assert.Equal(1, remesas.Rows.Count)
+        Assert.Equal(2L, CLng(remesas.Rows(0).Cells(0).Value))
+    End Sub
+
+    <Fact>
+    Public Sub UnPagoConfirmadoSaleDeLaRemesa()
+        Responder("frmConfirmacion", DialogResult.OK)
+        ClicCelda(f.gridRemesa, "IdPedido", 1)
+        Assert.Equal(1, f.gridRemesa.Rows.Count)
+        Assert.Equal(FormatNumber(50, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.lblTotalRemesa.Text)
+    End Sub
+
+    <Fact>
     Public Sub NuevaRemesaPasaAlSiguienteNumeroSinPagos()
         Pulsar(f.cmdNuevaRemesa)
         Assert.Equal("4", f.lblNumRemesa.Text)

@@ -97,6 +97,29 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub ImprimirMuestraElInformeDelPedido()
+        PedirHarina()
+        Pulsar(f.cmdGrabarPedido)
+        Pulsar(f.cmdImprimir)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(v) v.Text = "Vista previa")
+    End Sub
+
+    ' Enviar hands the order to OrderReportHelper with the supplier's address; with one, the report
+    ' goes attached to a mail, written to the pickup folder.
+    <Fact>
+    Public Sub ElPedidoSeEnviaConSuInformeAdjunto()
+        PedirHarina()
+        Pulsar(f.cmdGrabarPedido)
+        Dim id As Long = Consultar(bd, "SELECT id FROM pedidos")
+        Dim carpeta As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "correo-pruebas")
+        If IO.Directory.Exists(carpeta) Then IO.Directory.Delete(carpeta, True)
+        EmbeddedResources.OrderReportHelper.PrintAndSendOrder(bd, Utilidades(bd), id, New Proveedor(1, "Harinas del Sur"), "ventas@harinas.test", "Ana", Point.Empty, f.fr_botones.Size)
+        Dim correo As String = IO.File.ReadAllText(IO.Directory.GetFiles(carpeta, "*.eml").Single())
+        Assert.Contains("To: ventas@harinas.test", correo)
+        Assert.Contains("content-disposition: attachment", correo.ToLower())
+    End Sub
+
+    <Fact>
     Public Sub UnPedidoAbiertoPorNumeroSePuedeCambiarYGrabar()
         PedirHarina()
         Pulsar(f.cmdGrabarPedido)
