@@ -12,7 +12,7 @@ Partial Public Class frmEntradaPedido
 
     ''' <summary>
     ''' Asks for confirmation in a dialog laid over the entries panel. On OK it deletes the entry,
-    ''' drops the grid row and recalculates the order amount. Rows with index 0 or below never open
+    ''' drops the grid row and recalculates the order amount. Any entry row, the first included, opens
     ''' the dialog.
     ''' </summary>
     Private Sub EntradaRowClick(sender As Object, e As DataGridViewCellEventArgs) Handles gridEntrada.CellClick
@@ -20,7 +20,7 @@ Partial Public Class frmEntradaPedido
         Dim margenY As Single
         Dim loc As Point
 
-        If e.RowIndex > 0 Then
+        If e.RowIndex >= 0 Then
 
             ' Example: a 816-pixel-wide form with an 800-pixel client area gives 16 / 3 ≈ 5.33.
             margen = (Me.Width - Me.ClientSize.Width) / 3
@@ -69,10 +69,11 @@ Partial Public Class frmEntradaPedido
         Dim sql_lineapedido As String = _
                   "SELECT " & Tablas.LineaPedido.unidades_pedidas & "," &
                    Tablas.LineaPedido.unidades_solicitadas & " FROM " & Tablas.LineaPedido.nombreTabla &
-                   " WHERE " & Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentOrderId
+                   " WHERE " & Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentOrderId &
+                   " AND " & Tablas.LineaPedido.cod_articulo & "=" & codigoArticulo
         Dim dr As DataTableReader = _database.ConsultaBD_DataTableReader(sql_lineapedido)
 
-        ' Only the first returned order line is read. With no line, both quantities stay 0 and 0
+        ' The order's line of the deleted entry's product. With no line, both quantities stay 0 and 0
         ' is written back.
         If dr.Read Then
             unidadesSolicitadasPedido = IIf(IsDBNull(dr(Tablas.LineaPedido.unidades_pedidas)),
@@ -85,7 +86,8 @@ Partial Public Class frmEntradaPedido
         _database.Update_BD_Local(Tablas.LineaPedido.nombreTabla,
                             Tablas.LineaPedido.unidades_pedidas & "=" & unidadesSolicitadasPedido & ", " &
                             Tablas.LineaPedido.unidades_solicitadas & "=" & unidadesPedidas,
-                              Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentEntryId)
+                              Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentEntryId &
+                              " AND " & Tablas.LineaPedido.cod_articulo & "=" & codigoArticulo)
 
 
         res = _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla, Tablas.PedidoProveedor.estado & "=" & unidadesSolicitadasPedido,

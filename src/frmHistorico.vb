@@ -96,10 +96,6 @@ Partial Public Class frmHistorico
         frEstadoPedido.Visible = False
     End Sub
 
-    Private Sub ReloadOnDateChange(sender As Object, e As EventArgs) Handles dtpDesde.ValueChanged, dtpHasta.ValueChanged
-        LoadHistorico()
-    End Sub
-
     Private Sub BuscarPedidos(sender As Object, e As EventArgs) Handles Button1.Click
         LoadHistorico()
     End Sub
@@ -175,9 +171,11 @@ Partial Public Class frmHistorico
         lblImporte.Text = FormatNumber(fila.Cells("Importe").Value, OrderReportHelper.DefaultIntSetting, TriState.True, TriState.False, TriState.False)
         lblProveedor.Text = _currentOrderSupplier.nombre
 
-        If e.ColumnIndex = Ver.Index Then
+        'Con el panel de detalles abierto, este muestra el pedido elegido
+        If e.ColumnIndex = Ver.Index OrElse frEstadoPedido.Visible Then
             ShowOrderDetails(cmdVer, EventArgs.Empty)
-        ElseIf e.ColumnIndex = enviar.Index Then
+        End If
+        If e.ColumnIndex = enviar.Index Then
             SendOrder(cmdEnviar, EventArgs.Empty)
         End If
     End Sub
@@ -196,6 +194,7 @@ Partial Public Class frmHistorico
             txtTotalEntrega.Text = FormatNumber(totales.Rows(0)("recibido"), OrderReportHelper.DefaultIntSetting)
         End If
 
+        If frEstadoPedido.Visible Then Exit Sub
         frEstadoPedido.Left = Panel1.Width
         frEstadoPedido.Visible = True
         frEstadoPedido.BringToFront()

@@ -115,6 +115,7 @@ Public Class Tablas
         Public Const unidades_pedidas As String = "cantidad"
         Public Const unidades_solicitadas As String = "recibidas"
         Public Const num_pedido_proveedor As String = "pedido"
+        Public Const cod_articulo As String = "producto"
     End Class
 
     Public Class PedidoProveedor

@@ -96,6 +96,17 @@ Public Class EntradaTests
         Responder("frmEliminarEntrada", DialogResult.OK)
         ClicCelda(f.gridEntrada, "NOMBRE", 1)
         Assert.Equal({"Harina de trigo"}, f.gridEntrada.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NOMBRE").Value.ToString).ToArray())
+        ' The order's other line keeps its own quantity.
+        Assert.Equal({4.0, 5.0}, bd.ConsultaBD_DataTable("SELECT cantidad FROM lineasPedido WHERE pedido = 7 ORDER BY producto").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub LaPrimeraEntradaTambienSeQuita()
+        ElegirPedido7()
+        RecibirTrigo()
+        Responder("frmEliminarEntrada", DialogResult.OK)
+        ClicCelda(f.gridEntrada, "NOMBRE", 0)
+        Assert.Equal(0, f.gridEntrada.Rows.Count)
     End Sub
 
     <Fact>

@@ -41,6 +41,8 @@ Public Class HistoricoTests
         PulsarProveedor(f.panelProveedor, "TODOS LOS PROVEEDORES")
         f.dtpDesde.Value = Date.Today.AddMonths(-4)
         f.dtpHasta.Value = Date.Today.AddDays(-1)
+        Assert.Equal({8L, 7L}, Pedidos())
+        Pulsar(f.Button1)
         Assert.Equal({7L, 9L}, Pedidos())
     End Sub
 
@@ -56,6 +58,15 @@ Public Class HistoricoTests
         Assert.Equal("Harina de trigo", f.gridPedido.Rows(0).Cells("Producto").Value)
         Pulsar(f.cmdCerrarDetalles)
         Assert.False(f.frEstadoPedido.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ConLosDetallesAbiertosOtroPedidoMuestraSusLineas()
+        ElegirPedido7()
+        Pulsar(f.cmdVer)
+        ClicCelda(f.gridHistorico, "Pedido", Array.IndexOf(Pedidos(), 8L))
+        Assert.Equal(0, f.gridPedido.Rows.Count)
+        Assert.Equal(FormatNumber(22, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.txtTotalPedido.Text)
     End Sub
 
     <Fact>
