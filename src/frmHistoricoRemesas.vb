@@ -29,6 +29,7 @@ Public Class frmHistoricoRemesas
             "FROM RemesasAbonos ra LEFT JOIN Remesas_Pagos rp ON rp.IdRemesa = ra.IdRemesa " &
             "WHERE ra.FechaCierre IS NOT NULL " &
             "GROUP BY ra.IdRemesa, ra.FechaCierre ORDER BY ra.FechaCierre DESC, ra.IdRemesa DESC")
+        gridRemesas.Columns("Total").DefaultCellStyle.Format = "N2"
         CargarPagos()
     End Sub
 

@@ -144,9 +144,9 @@ Partial Public Class frmPagosPendientes
 
     Private Sub HandleRemoveRowClick(sender As Object, e As DataGridViewCellEventArgs) Handles gridRemesa.CellClick
         If Me.gridRemesa.RowCount > 0 Then
-            ' The header row is -1. Only clicks on the IdPedido column of rows after the first
-            ' open the confirmation.
-            If e.RowIndex > 0 And e.ColumnIndex = gridRemesa.Columns.Item("IdPedido").Index Then
+            ' The header row is -1. Only clicks on the IdPedido column of a payment row, the first
+            ' included, open the confirmation.
+            If e.RowIndex >= 0 And e.ColumnIndex = gridRemesa.Columns.Item("IdPedido").Index Then
                 Dim idPago As Long = CLng(gridRemesa.CurrentRow.Cells.Item("IdPago").Value)
                 Dim cliente As String = gridRemesa.CurrentRow.Cells.Item("Nombre").Value.ToString
                 Dim importe = CDbl(gridRemesa.CurrentRow.Cells.Item("Importe").Value)
@@ -175,11 +175,11 @@ Partial Public Class frmPagosPendientes
         If Me.Button4.Tag = 5 Then
             Me.Button4.Tag = 1
             Me.Button4.Text = "Compactar"
-            Dim i As Integer = Filtrar_DataGridView(1)
+            Dim i As Integer = Filtrar_DataGridView(0)
         Else
             Me.Button4.Tag = 5
             Me.Button4.Text = "Descompactar"
-            Dim i As Integer = Filtrar_DataGridView(0)
+            Dim i As Integer = Filtrar_DataGridView(1)
         End If
     End Sub
 

@@ -140,7 +140,7 @@ Partial Class frmPagosPendientes
         Me.Button4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button4.Image = CType(resources.GetObject("Button4.Image"), System.Drawing.Image)
         Me.Button4.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.Button4.Location = New System.Drawing.Point(374, 167)
+        Me.Button4.Location = New System.Drawing.Point(374, 401)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(222, 125)
         Me.Button4.TabIndex = 227
@@ -564,9 +564,9 @@ Partial Class frmPagosPendientes
         Me.Panel2.Controls.Add(Me.cmdNuevaRemesa)
         Me.Panel2.Controls.Add(Me.Label10)
         Me.Panel2.Controls.Add(Me.Label8)
-        Me.Panel2.Location = New System.Drawing.Point(41, 4)
+        Me.Panel2.Location = New System.Drawing.Point(41, 195)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(876, 158)
+        Me.Panel2.Size = New System.Drawing.Size(876, 200)
         Me.Panel2.TabIndex = 0
         '
         'gridRemesa
@@ -629,22 +629,22 @@ Partial Class frmPagosPendientes
         'pedidoRemesa
         '
         Me.pedidoRemesa.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.pedidoRemesa.DataPropertyName = "RefOriginal"
+        Me.pedidoRemesa.DataPropertyName = "IdPedido"
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.pedidoRemesa.DefaultCellStyle = DataGridViewCellStyle6
         Me.pedidoRemesa.FillWeight = 30.0!
         Me.pedidoRemesa.HeaderText = "Pedido"
-        Me.pedidoRemesa.Name = "pedidoRemesa"
+        Me.pedidoRemesa.Name = "IdPedido"
         Me.pedidoRemesa.ReadOnly = True
         '
         'ProveedorRemesa
         '
         Me.ProveedorRemesa.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.ProveedorRemesa.DataPropertyName = "dbNombre"
+        Me.ProveedorRemesa.DataPropertyName = "Nombre"
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.ProveedorRemesa.DefaultCellStyle = DataGridViewCellStyle7
         Me.ProveedorRemesa.HeaderText = "Proveedor"
-        Me.ProveedorRemesa.Name = "ProveedorRemesa"
+        Me.ProveedorRemesa.Name = "Nombre"
         Me.ProveedorRemesa.ReadOnly = True
         '
         'ImporteRemesa
@@ -739,7 +739,7 @@ Partial Class frmPagosPendientes
         Me.lblNumRemesa.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblNumRemesa.ForeColor = System.Drawing.Color.Black
         Me.lblNumRemesa.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.lblNumRemesa.Location = New System.Drawing.Point(363, 46)
+        Me.lblNumRemesa.Location = New System.Drawing.Point(363, 169)
         Me.lblNumRemesa.Name = "lblNumRemesa"
         Me.lblNumRemesa.Size = New System.Drawing.Size(28, 20)
         Me.lblNumRemesa.TabIndex = 226
@@ -755,7 +755,7 @@ Partial Class frmPagosPendientes
         Me.cmdNuevaRemesa.Image = CType(resources.GetObject("cmdNuevaRemesa.Image"), System.Drawing.Image)
         Me.cmdNuevaRemesa.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdNuevaRemesa.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.cmdNuevaRemesa.Location = New System.Drawing.Point(194, 33)
+        Me.cmdNuevaRemesa.Location = New System.Drawing.Point(194, 158)
         Me.cmdNuevaRemesa.Name = "cmdNuevaRemesa"
         Me.cmdNuevaRemesa.Size = New System.Drawing.Size(163, 38)
         Me.cmdNuevaRemesa.TabIndex = 223
@@ -768,7 +768,7 @@ Partial Class frmPagosPendientes
         Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label10.ForeColor = System.Drawing.Color.Black
         Me.Label10.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.Label10.Location = New System.Drawing.Point(123, 46)
+        Me.Label10.Location = New System.Drawing.Point(123, 169)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(58, 20)
         Me.Label10.TabIndex = 225
@@ -794,7 +794,7 @@ Partial Class frmPagosPendientes
         Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
         Me.Button1.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.Button1.Location = New System.Drawing.Point(590, 167)
+        Me.Button1.Location = New System.Drawing.Point(41, 167)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(307, 22)
         Me.Button1.TabIndex = 194
@@ -844,12 +844,12 @@ Partial Class frmPagosPendientes
         'Pedido
         '
         Me.Pedido.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.Pedido.DataPropertyName = "CodProveedor"
+        Me.Pedido.DataPropertyName = "id"
         DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.Pedido.DefaultCellStyle = DataGridViewCellStyle12
         Me.Pedido.FillWeight = 30.0!
         Me.Pedido.HeaderText = "Pedido"
-        Me.Pedido.Name = "Pedido"
+        Me.Pedido.Name = "id"
         Me.Pedido.ReadOnly = True
         '
         'Ver
@@ -889,7 +889,7 @@ Partial Class frmPagosPendientes
         'proveedor
         '
         Me.proveedor.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.proveedor.DataPropertyName = "dbNombre"
+        Me.proveedor.DataPropertyName = "nombre"
         DataGridViewCellStyle16.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.proveedor.DefaultCellStyle = DataGridViewCellStyle16
         Me.proveedor.FillWeight = 50.0!
@@ -900,7 +900,7 @@ Partial Class frmPagosPendientes
         'Neto
         '
         Me.Neto.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.Neto.DataPropertyName = "BaseImponible"
+        Me.Neto.DataPropertyName = "neto"
         DataGridViewCellStyle17.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle17.Format = "C2"
         DataGridViewCellStyle17.NullValue = Nothing
@@ -913,7 +913,7 @@ Partial Class frmPagosPendientes
         'Impuesto
         '
         Me.Impuesto.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.Impuesto.DataPropertyName = "ImporteIVA"
+        Me.Impuesto.DataPropertyName = "iva"
         DataGridViewCellStyle18.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle18.Format = "C2"
         DataGridViewCellStyle18.NullValue = Nothing
@@ -926,7 +926,7 @@ Partial Class frmPagosPendientes
         'Importe
         '
         Me.Importe.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.Importe.DataPropertyName = "TotalPedido"
+        Me.Importe.DataPropertyName = "precio"
         DataGridViewCellStyle19.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle19.Format = "C2"
         DataGridViewCellStyle19.NullValue = Nothing
@@ -950,7 +950,7 @@ Partial Class frmPagosPendientes
         'TotalPagado
         '
         Me.TotalPagado.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
-        Me.TotalPagado.DataPropertyName = "TotalPagado"
+        Me.TotalPagado.DataPropertyName = "importepagado"
         DataGridViewCellStyle21.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle21.Format = "C2"
         DataGridViewCellStyle21.NullValue = Nothing

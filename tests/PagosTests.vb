@@ -47,11 +47,28 @@ Public Class PagosTests
     <Fact>
     Public Sub CompactarDejaLosPagosParcialesSinFechaYVuelve()
         Pulsar(f.Button4)
+        Assert.Equal({8L}, Pedidos())
         Assert.Equal("Descompactar", f.Button4.Text)
         Pulsar(f.Button4)
-        Assert.Equal({8L}, Pedidos())
-        Pulsar(f.Button4)
         Assert.Equal({8L, 7L}, Pedidos())
+    End Sub
+
+    <Fact>
+    Public Sub NingunControlTapaOtro()
+        For Each padre As Control In {f, f.Panel1, f.Panel2}
+            Dim hijos = padre.Controls.Cast(Of Control).Where(Function(c) c.Visible).ToList()
+            For Each a As Control In hijos
+                Assert.True(padre.ClientRectangle.Contains(a.Bounds), a.Name)
+                Assert.DoesNotContain(hijos, Function(b) b IsNot a AndAlso b.Bounds.IntersectsWith(a.Bounds))
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LasColumnasMuestranPedidoProveedorEImportes()
+        Dim fila As DataGridViewRow = f.gridHistorico.Rows(0), pago As DataGridViewRow = f.gridRemesa.Rows(0)
+        Assert.Equal({"8", "Harinas del Sur", "50", "5", "55"}, {f.Pedido, f.proveedor, f.Neto, f.Impuesto, f.Importe}.Select(Function(c) CStr(fila.Cells(c.Index).Value)))
+        Assert.Equal({"7", "Harinas del Sur"}, {f.pedidoRemesa, f.ProveedorRemesa}.Select(Function(c) CStr(pago.Cells(c.Index).Value)))
     End Sub
 
     <Fact>
@@ -73,14 +90,15 @@ Public Class PagosTests
         Dim remesas = Todos(Of DataGridView)(h)(0)
         Assert.Equal(1, remesas.Rows.Count)
         Assert.Equal(2L, CLng(remesas.Rows(0).Cells(0).Value))
+        Assert.Equal(FormatNumber(15, 2), remesas.Rows(0).Cells("Total").FormattedValue)
     End Sub
 
     <Fact>
     Public Sub UnPagoConfirmadoSaleDeLaRemesa()
         Responder("frmConfirmacion", DialogResult.OK)
-        ClicCelda(f.gridRemesa, "IdPedido", 1)
+        ClicCelda(f.gridRemesa, "IdPedido", 0)
         Assert.Equal(1, f.gridRemesa.Rows.Count)
-        Assert.Equal(FormatNumber(50, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.lblTotalRemesa.Text)
+        Assert.Equal(FormatNumber(20, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.lblTotalRemesa.Text)
     End Sub
 
     <Fact>
