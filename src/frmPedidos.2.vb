@@ -130,6 +130,8 @@ Partial Public Class frmPedidos
         'Lo mismo ocurre con los botones de youtube
         cmdYoutube.Location = cmdAyuda.Location
 
+        'Enviar saldría tapando a Salir: va a la izquierda de la ayuda, donde la barra está libre
+        cmdEnviar.Left = cmdAyuda.Left - cmdEnviar.Width - GAP_PANELES
 
 
         'Mostramos el botón de la ayuda y youtube sólo al Admin y al Programador

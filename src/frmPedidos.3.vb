@@ -10,14 +10,24 @@ Partial Public Class frmPedidos
     Private Sub configurarForm()
         InitializeComponent()
 
-        picFotoProd = New PictureBox With {.Location = New Point(230, 130), .Size = New Size(64, 54), .SizeMode = PictureBoxSizeMode.Zoom}
+        'La foto va a la derecha del coste, ya escalado con la fuente del formulario
+        picFotoProd = New PictureBox With {.Location = New Point(txtCoste.Right + 6, txtCoste.Top), .Size = New Size(64, 54), .SizeMode = PictureBoxSizeMode.Zoom}
         frDatosProducto.Controls.Add(picFotoProd)
+
+        'Panel6 y el de datos del producto, tan altos como las unidades que llevan debajo del total
+        Panel6.Height = Label13.Bottom + 4
+        frDatosProducto.Height = Panel6.Bottom + 4
 
         Dim resizer As New Redimensionar.Redimensionar
         resizer.CambiarTamaño(Me, Me.Width, Me.Height, Screen.PrimaryScreen.WorkingArea.Width, Screen.PrimaryScreen.WorkingArea.Height)
 
         FormColoring.Colorer = New Redimensionar.Colorear(_database.conexion, _utilities.disco_num, _utilities.proc)
         FormColoring.Colorer.ColorearFormulario(Me)
+
+        'Como en las demás pantallas: Panel1 bajo la cabecera y la barra de botones bajo Panel1, todo dentro del formulario
+        Panel1.Location = New Point(ClientSize.Width - Panel1.Width, fr_cabecera.Height + 6)
+        Panel1.Height = ClientSize.Height - Panel1.Top - fr_botones.Height
+        fr_botones.Top = fr_cabecera.Height + Panel1.Height + 6
     End Sub
 
     'Deja el formulario listo para un pedido nuevo
@@ -127,7 +137,7 @@ Partial Public Class frmPedidos
         Dim impuesto As Double = CDbl(txtImpuesto.Text)
 
         If _currentOrderId > ID_PEDIDO_NULO Then
-            EjecutarSQL(_database, "UPDATE pedidos SET proveedor = @p1, neto = @p2, iva = @p3, precio = @p4 WHERE id = @p0", _currentOrderId, _supplier.codigo, neto, impuesto, neto + impuesto)
+            EjecutarSQL(_database, "UPDATE pedidos SET proveedor = @p1, neto = @p2, iva = @p3, precio = @p4, importePendientePago = @p4 - importepagado WHERE id = @p0", _currentOrderId, _supplier.codigo, neto, impuesto, neto + impuesto)
             EjecutarSQL(_database, "DELETE FROM lineasPedido WHERE pedido = @p0", _currentOrderId)
         Else
             EjecutarSQL(_database, "INSERT INTO pedidos (fecha, idcliente, tienda, proveedor, neto, iva, precio, importePendientePago) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p6)",
@@ -154,7 +164,7 @@ Partial Public Class frmPedidos
     Private Sub ImprimirPedido(sender As Object, e As EventArgs) Handles cmdImprimir.Click
         If _currentOrderId <= ID_PEDIDO_NULO Then Exit Sub
         Dim mr As New MostrarReport(posicionEspera(), fr_botones.Size)
-        mr.ImprimirPedido(_database, _currentOrderId, _supplier.nombre, _database.obtenerDirecciomProveedor(_supplier.codigo), Date.Now, CONFIGURACION, False, "")
+        mr.ImprimirPedido(_database, _currentOrderId, _supplier.nombre, _database.obtenerDirecciomProveedor(_supplier.codigo), ConsultarSQL(_database, "SELECT fecha FROM pedidos WHERE id = @p0", _currentOrderId).Rows(0)(0), CONFIGURACION, False, "")
     End Sub
 
     Private Sub EnviarPedido(sender As Object, e As EventArgs) Handles cmdEnviar.Click

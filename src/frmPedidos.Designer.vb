@@ -1027,18 +1027,18 @@ Partial Public Class frmPedidos
         'Nombre
         '
         Me.Nombre.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
-        Me.Nombre.DataPropertyName = "nombre"
+        Me.Nombre.DataPropertyName = "Descripcion"
         Me.Nombre.HeaderText = "Pedido"
-        Me.Nombre.Name = "Pedido"
+        Me.Nombre.Name = "Descripcion"
         Me.Nombre.ReadOnly = True
         '
         'coste
         '
         Me.coste.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
-        Me.coste.DataPropertyName = "Precio"
+        Me.coste.DataPropertyName = "costeRef"
         Me.coste.FillWeight = 60.0!
         Me.coste.HeaderText = "Coste"
-        Me.coste.Name = "Precio"
+        Me.coste.Name = "costeRef"
         Me.coste.ReadOnly = True
         '
         'ult_Pedido

@@ -59,6 +59,18 @@ Public Class PedidosTests
         Assert.Equal(FormatNumber(11, 2), f.txtTotal.Text)
     End Sub
 
+    ' Each shown button of the bar lies in the form, off Panel1 and on top where it is clicked; the
+    ' units box lies inside its panel.
+    <Fact>
+    Public Sub LaBarraYLasUnidadesSeVen()
+        For Each b As Button In Todos(Of Button)(f.fr_botones).Where(Function(x) x.Visible)
+            Dim r As New Rectangle(b.Left + f.fr_botones.Left, b.Top + f.fr_botones.Top, b.Width, b.Height)
+            Assert.True(f.ClientRectangle.Contains(r) AndAlso Not f.Panel1.Bounds.IntersectsWith(r), b.Text)
+            Assert.Same(b, f.fr_botones.GetChildAtPoint(New Point(b.Left + b.Width \ 2, b.Top + b.Height \ 2), GetChildAtPointSkip.Invisible))
+        Next
+        Assert.True(f.txtUnidades.Parent.ClientRectangle.Contains(f.txtUnidades.Bounds))
+    End Sub
+
     <Fact>
     Public Sub UnaLineaPulsadaSaleDelPedido()
         PedirHarina()
@@ -138,6 +150,17 @@ Public Class PedidosTests
         Assert.Equal(1L, Consultar(bd, "SELECT COUNT(*) FROM pedidos"))
         Assert.Equal(2L, Consultar(bd, "SELECT producto FROM lineasPedido WHERE pedido = " & id))
         Assert.Equal(6.6, Consultar(bd, "SELECT precio FROM pedidos"), 6)
+    End Sub
+
+    ' Saved again with 5 of its 11 paid, a second line makes it owe 22 - 5.
+    <Fact>
+    Public Sub UnPedidoRegrabadoDebeSuNuevoTotalMenosLoPagado()
+        PedirHarina()
+        Pulsar(f.cmdGrabarPedido)
+        bd.Update_BD_Local("pedidos", "importepagado = 5", "")
+        PedirHarina()
+        Pulsar(f.cmdGrabarPedido)
+        Assert.Equal(17.0, Consultar(bd, "SELECT importePendientePago FROM pedidos"))
     End Sub
 
 End Class
