@@ -7,6 +7,11 @@ Public Class frmConfirmacion
     Friend WithEvents cmdAceptar As System.Windows.Forms.Button
     Friend WithEvents cmdCancelar As System.Windows.Forms.Button
 
+    'Para las confirmaciones que ponen su propio texto y forma (frmEliminarEntrada)
+    Protected Sub New()
+        InitializeComponent()
+    End Sub
+
     'Cierre del pedido numPedido del proveedor nomProveedor, con su mercancía ya recibida
     Public Sub New(ByVal bd As ConexionBD.ConexionBD, ByVal ut As Utilidades.Utilidades1, ByVal flag As Boolean, ByVal numPedido As String, ByVal nomProveedor As String)
 
