@@ -206,7 +206,11 @@ Partial Public Class frmEntradaPedido
             Dim coste As Double = 0
             Dim precio As Double = 0
             Dim PrecioCompra As Double = 0
-            Dim codigoPedido As Long = LoadProductData(strproveedor, codigoLinea, unidades, coste, PrecioCompra)
+            ' The purchase cost goes to unidades and the sale price to coste, where ShowProductInfo
+            ' below takes the cost and the price. Stock and minimum order units are not shown.
+            Dim existencias As String = ""
+            Dim unidadesMinimo As Double = 0
+            Dim codigoPedido As Long = LoadProductData(strproveedor, existencias, unidades, unidadesMinimo, coste)
             If codigoPedido > 0 Then
                 ' Units 20 with PrecioCompra 150 gives 30.
                 precio = (unidades * PrecioCompra) / 100
@@ -214,7 +218,7 @@ Partial Public Class frmEntradaPedido
             End If
         ElseIf gridDetallesPedido.Rows.Count = 1 Then
             Dim fila As DataGridViewRow = gridDetallesPedido.Rows(0)
-            ShowProductInfo(fila.Cells(gCampogridPedidoCodigoPedido).Value, fila.Cells(gCampogridPedidoNombre).Value, fila.Cells(gCampogridPedidoCodigoBarras).Value, fila.Cells(gCampogridPedidoUnidades).Value, fila.Cells(gCampogridPedidoCosteUnSinIva).Value, fila.Cells(gCampogridPedidoPrecioVenta).Value, fila.Cells(gCampogridPedidoPrecioConIvaLinea).Value, fila.Cells(gCampogridPedidoCosteSinIvaLinea).Value)
+            ShowProductInfo(fila.Cells(gCampogridPedidoCodigoLinea).Value, fila.Cells(gCampogridPedidoNombre).Value, fila.Cells(gCampogridPedidoCodigoBarras).Value, fila.Cells(gCampogridPedidoUnidades).Value, fila.Cells(gCampogridPedidoCosteUnSinIva).Value, fila.Cells(gCampogridPedidoPrecioVenta).Value, fila.Cells(gCampogridPedidoPrecioConIvaLinea).Value, fila.Cells(gCampogridPedidoCosteSinIvaLinea).Value)
             fila = Nothing
         End If
     End Sub

@@ -30,9 +30,10 @@ Partial Public Class frmEntradaPedido
             LoadProductData = dtrLector.Item("Codigo")
             nombre = dtrLector.Item("Nombre")
             existencias = dtrLector.Item("Existencias")
-            precioCompra = dtrLector.Item("UltimoPrecioCompra")
-            unidadesMinimo = dtrLector.Item("UltimaUnidadesMinimoPedido")
-            precioVenta = dtrLector.Item("UltimoPrecioVenta")
+            ' A product with no supplier row gives nulls here, read as 0.
+            precioCompra = IIf(IsDBNull(dtrLector.Item("UltimoPrecioCompra")), 0, dtrLector.Item("UltimoPrecioCompra"))
+            unidadesMinimo = IIf(IsDBNull(dtrLector.Item("UltimaUnidadesMinimoPedido")), 0, dtrLector.Item("UltimaUnidadesMinimoPedido"))
+            precioVenta = IIf(IsDBNull(dtrLector.Item("UltimoPrecioVenta")), 0, dtrLector.Item("UltimoPrecioVenta"))
         End If
 
     End Function
@@ -120,10 +121,10 @@ Partial Public Class frmEntradaPedido
     ''' <summary>
     ''' Writes three header rows keyed by _currentEntryId: CABECERASPEDIDOSENTRADA, then
     ''' CABECERASPEDIDOS and PedidosPdtsRecibir. The last two are written only when the first insert
-    ''' succeeds.
+    ''' succeeds, and the result is True only when the first and the last are written.
     ''' </summary>
     Private Function SaveOrder() As Boolean
-        SaveOrder = 1
+        SaveOrder = 0
         Dim sSQL As String = ""
         _currentEntryId = NextSequenceNumber()
 
@@ -132,17 +133,16 @@ Partial Public Class frmEntradaPedido
             & ",NumeroPedidoProveedor" _
             & ")Values(" & _currentEntryId & ",1,'" _
             & IIf(txtPedido.Text.Length = 0, "PEDIDO " & _currentEntryId, Replace(txtPedido.Text, "'", "''")) & "',0,0," _
-            & "30," & _currentSupplier.codigo & ",'" _
+            & "30,getDate(),'" & EmbeddedResources.OrderReportHelper.EmployeePermissions.codigo & "'," & _currentSupplier.codigo & ",'" _
             & IIf(txtPedido.Text.Length = 0, "PEDIDO " & _currentEntryId, Replace(txtPedido.Text, "'", "''")) & "'"
 
-        sSQL = sSQL & ",0"
-        sSQL = sSQL & ",getDate())"
+        sSQL = sSQL & ",0)"
 
         If _database.Insert_BD_Local("CABECERASPEDIDOSENTRADA", sSQL, "") Then
             sSQL = "INSERT INTO CABECERASPEDIDOS(CodigoPedido,CodigoPedidoProveedor, FechaPedido,FechaEntrega,CodigoEmpleado,CodigoProveedor,Observaciones)" _
                 & "VALUES(" & _currentEntryId & "," & _currentEntryId & ",'" _
                 & System.DateTime.Now.ToString(_databaseEngine) & "',GetDate()"
-            sSQL = sSQL & "," & _currentOrderId
+            sSQL = sSQL & ",'" & EmbeddedResources.OrderReportHelper.EmployeePermissions.codigo & "'," & _currentSupplier.codigo
 
             sSQL = sSQL & ",''"
             sSQL = sSQL & ")"
@@ -151,10 +151,9 @@ Partial Public Class frmEntradaPedido
             sSQL = "INSERT INTO PedidosPdtsRecibir(CodigoPedido,CodigoPedidoProveedor, FechaPedido,FechaEntrega,CodigoEmpleado,CodigoProveedor)" _
                 & "VALUES(" & _currentEntryId & "," & _currentEntryId & ",'" _
                 & System.DateTime.Now.ToShortDateString & "', '" & Replace(txtEntrega.Text, "'", "''") & "','" _
-                & IIf(txtPedido.Text.Length = 0, "PEDIDO " & _currentEntryId, Replace(txtPedido.Text, "'", "''")) & "','" _
-                & System.DateTime.Now.ToShortDateString & "'" _
+                & EmbeddedResources.OrderReportHelper.EmployeePermissions.codigo & "'" _
                 & "," & _currentSupplier.codigo
-            sSQL = sSQL & "," & _currentEntryId & ")"
+            sSQL = sSQL & ")"
 
             If _database.Insert_BD_Local("PedidosPdtsRecibir", sSQL, "") = 1 Then
                 SaveOrder = 1
@@ -164,17 +163,17 @@ Partial Public Class frmEntradaPedido
     End Function
 
     ''' <summary>
-    ''' Returns the current highest CodigoPedido, not that value plus one. An empty table gives 0
-    ''' because MAX yields NULL. ULTIMACOMPRA receives max + 1, so a highest value of 41 returns 41
-    ''' and stores 42.
+    ''' Returns the next CodigoPedido, the current highest plus one. An empty table gives 1 because
+    ''' MAX yields NULL. ULTIMACOMPRA receives the same value, so a highest value of 41 returns and
+    ''' stores 42.
     ''' </summary>
     Private Function NextSequenceNumber() As Long
         NextSequenceNumber = 0
         Dim sSQL As String = "Select Max(CodigoPedido) as Codigo From CabecerasPedidos"
         Dim dtrLector As DataTableReader = _database.ConsultaBD_DataTableReader(sSQL)
         If dtrLector.Read Then
-            NextSequenceNumber = IIf(IsDBNull(dtrLector("Codigo")), 0, dtrLector("Codigo"))
-            Dim sq = "UPDATE ULTIMACOMPRA SET CodigoCabeceraPedido=" & NextSequenceNumber + 1 & ""
+            NextSequenceNumber = IIf(IsDBNull(dtrLector("Codigo")), 0, dtrLector("Codigo")) + 1
+            Dim sq = "UPDATE ULTIMACOMPRA SET CodigoCabeceraPedido=" & NextSequenceNumber & ""
             Dim sqlExiste = "Select * From ULTIMACOMPRA"
             _database.Update_BD_Local("ULTIMACOMPRA", sq, sqlExiste)
         Else
@@ -183,30 +182,30 @@ Partial Public Class frmEntradaPedido
     End Function
 
     ''' <summary>
-    ''' Adds this line's amounts onto the pending-receipt and order rows, then inserts the order
-    ''' line under _currentOrderId.
+    ''' Adds this line's units and amount onto the pending-receipt row and the line's units onto its
+    ''' article's order lines, both of the header _currentEntryId, then inserts the order line.
+    ''' Str writes the numbers with a point whatever the culture.
     ''' </summary>
     Private Sub UpdateOrderLine(ByVal codigoArticulo As Long, ByVal unidades As Double, ByVal total As Double, ByVal observaciones As String, ByVal importe As Double)
-        Dim sSQLu As String = "UPDATE PedidosPdtsRecibir SET Unidades=Unidades+" & total & "" _
-            & ",ttl=ttl+" & importe & ""
+        Dim sSQLu As String = "UPDATE PedidosPdtsRecibir SET Unidades=Unidades+" & Str(unidades) & "" _
+            & ",ttl=ttl+" & Str(importe) & " WHERE CodigoPedido=" & _currentEntryId
         Dim sSQLE As String = "Select * From PedidosPdtsRecibir Where CodigoPedido=" & _currentEntryId
         Dim i = _database.Update_BD_Local("CABECERASPEDIDOSENTRADA", sSQLu, sSQLE)
 
-        sSQLu = "UPDATE LINEASPEDIDOS SET Unidades=Unidades+" & total & ""
+        sSQLu = "UPDATE LINEASPEDIDOS SET Unidades=Unidades+" & Str(unidades) & " WHERE CodigoPedido=" & _currentEntryId & " AND CodigoArticulo=" & codigoArticulo
         sSQLE = "Select * From PedidosPdtsRecibir Where CodigoPedido=" & _currentEntryId
         Dim iu = _database.Update_BD_Local("CABECERASPEDIDOS", sSQLu, sSQLE)
 
         Dim c2 As String = "INSERT INTO LINEASPEDIDOS(CodigoLineaPedido,CodigoPedido, Fecha,CodigoArticulo,Unidades,NumeroArticulosServidos,Observaciones)" _
-           & "VALUES(" & _currentOrderId & ""
+           & "VALUES(" & _currentOrderId & "," & _currentEntryId & ",getDate()"
 
         c2 = c2 & ",'" & codigoArticulo & "'"
-        c2 = c2 & ",'" & unidades & "'"
-        c2 = c2 & ",'" & total & "'"
-        c2 = c2 & ",'" & importe & "'"
-        c2 = c2 & ",'" & Replace(observaciones, "'", "''") & "'"
+        c2 = c2 & "," & Str(unidades)
+        c2 = c2 & "," & Str(unidades)
+        c2 = c2 & ",'" & Replace(observaciones, "'", "''") & "')"
 
         Dim ii = _database.Insert_BD_Local("LINEASPEDIDOS", c2, "")
-        _database.Update_BD_Local("ULTIMACOMPRA", "UPDATE ULTIMACOMPRA SET NumeroLineaPedido=", "UltimaCompra Where CodigoArticulo='" & Replace(txtPedido.Text, "'", "''") & "'")
+        _database.Update_BD_Local("ULTIMACOMPRA", "UPDATE ULTIMACOMPRA SET NumeroLineaPedido=" & _currentOrderId, "Select * From UltimaCompra Where CodigoArticulo='" & Replace(txtPedido.Text, "'", "''") & "'")
 
     End Sub
 End Class

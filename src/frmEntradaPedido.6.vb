@@ -46,6 +46,7 @@ Partial Public Class frmEntradaPedido
                 ' the order.
                 UpdateOrderAmount()
             End If
+            frmElimEntrada.Dispose()
 
         End If
 
@@ -53,7 +54,7 @@ Partial Public Class frmEntradaPedido
 
     ''' <summary>
     ''' The delete matches on order, article code and units together, so every stored entry with
-    ''' those same three values is removed.
+    ''' those same three values is removed. Str writes the numbers with a point whatever the culture.
     ''' </summary>
     Private Sub DeleteEntryAndUpdateStock(codigoArticulo As Long, unidades As Double)
 
@@ -61,7 +62,7 @@ Partial Public Class frmEntradaPedido
         Dim res As Integer = _database.Delete_BD_Local("entrada_mercancia",
                                                     Tablas.EntradaMercancia.num_pedido & "=" & _currentOrderId &
                                                     " AND " & Tablas.EntradaMercancia.cod_articulo & "=" & codigoArticulo &
-                                                    " AND " & Tablas.EntradaMercancia.unidades & "=" & unidades)
+                                                    " AND " & Tablas.EntradaMercancia.unidades & "=" & Str(unidades))
 
         Dim unidadesSolicitadasPedido As Double = 0
         Dim unidadesPedidas As Double = 0
@@ -84,14 +85,14 @@ Partial Public Class frmEntradaPedido
 
 
         _database.Update_BD_Local(Tablas.LineaPedido.nombreTabla,
-                            Tablas.LineaPedido.unidades_pedidas & "=" & unidadesSolicitadasPedido & ", " &
-                            Tablas.LineaPedido.unidades_solicitadas & "=" & unidadesPedidas,
-                              Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentEntryId &
+                            Tablas.LineaPedido.unidades_pedidas & "=" & Str(unidadesSolicitadasPedido) & ", " &
+                            Tablas.LineaPedido.unidades_solicitadas & "=" & Str(unidadesPedidas),
+                              Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentOrderId &
                               " AND " & Tablas.LineaPedido.cod_articulo & "=" & codigoArticulo)
 
 
-        res = _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla, Tablas.PedidoProveedor.estado & "=" & unidadesSolicitadasPedido,
-                               Tablas.PedidoProveedor.num_himnario & "=" & _currentEntryId)
+        res = _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla, Tablas.PedidoProveedor.estado & "=" & Str(unidadesSolicitadasPedido),
+                               Tablas.PedidoProveedor.num_himnario & "=" & _currentOrderId)
 
     End Sub
 
@@ -102,7 +103,8 @@ Partial Public Class frmEntradaPedido
 
     ''' <summary>
     ''' Stores the summed units of the order's remaining entries in estado. Example: entries of 4
-    ''' and 6.5 units give 10.5. With no entries, SUM returns NULL and 0 is stored.
+    ''' and 6.5 units give 10.5. With no entries, SUM returns NULL and 0 is stored. Str writes the
+    ''' number with a point whatever the culture.
     ''' </summary>
     Private Sub UpdateOrderAmount()
         Dim cantidad As Double = 0
@@ -116,7 +118,7 @@ Partial Public Class frmEntradaPedido
         End If
 
         _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla,
-                                Tablas.PedidoProveedor.estado & "=" & cantidad,
+                                Tablas.PedidoProveedor.estado & "=" & Str(cantidad),
                                 Tablas.PedidoProveedor.num_himnario & "=" & _currentOrderId)
     End Sub
 
@@ -237,9 +239,9 @@ Partial Public Class frmEntradaPedido
         End If
 
         Dim iva As Double = txtCoste.Tag()
-        ' Tag holds only the tax part, rounded to 2 places, while the label text shows the pre-tax
-        ' amount. Example: 3 units at 10.00 with Tag 21 gives text 30.00 and Tag 6.3.
-        coste_final = unidades * pvd * (iva / 100)
+        ' Tag holds the amount with its tax, rounded to 2 places, while the label text shows the
+        ' pre-tax amount. Example: 3 units at 10.00 with Tag 21 gives text 30.00 and Tag 36.3.
+        coste_final = unidades * pvd * (1 + iva / 100)
         lblTotal.Tag = Math.Round(coste_final, 2, MidpointRounding.AwayFromZero)
 
         lblTotal.Text = FormatNumber(unidades * pvd)
@@ -279,11 +281,11 @@ Partial Public Class frmEntradaPedido
     Private Sub PrintOrder(sender As Object, e As EventArgs) Handles cmdImprimir.Click
         Dim loc As Point
         Dim margen As Integer
-        ' Half the horizontal chrome. The Y offset adds the caption height and fr_botones.Top so
-        ' the report opens over the button bar.
+        ' Half the horizontal chrome. The Y offset adds the caption height and top border and
+        ' fr_botones.Top so the report opens over the button bar.
         margen = (Me.Width - Me.ClientSize.Width) / 2
         loc.X = Me.Left + margen
-        loc.Y = Me.Top + margen + (Me.Height - Me.ClientSize.Height) + fr_botones.Top
+        loc.Y = Me.Top - margen + (Me.Height - Me.ClientSize.Height) + fr_botones.Top
         Dim mr As New MostrarReport(loc, fr_botones.Size)
         mr.ImprimirPedido(_database, txtPedido.Text, _currentSupplier.nombre, _database.obtenerDirecciomProveedor(_currentSupplier.codigo),
                  Date.Now(), CONFIGURACION, True, "")

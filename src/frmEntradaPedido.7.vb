@@ -24,7 +24,7 @@ Partial Public Class frmEntradaPedido
         sqlUpdate = sqlUpdate & StringResources.ReadString(15300) & (ReadOrderedUnits(codProducto) + cantidad) & StringResources.ReadString(12120)
         sqlUpdate = sqlUpdate & StringResources.ReadString(15317) & (ReadReceivedUnits(codProducto) + cantidad) & StringResources.ReadString(12120)
         sqlUpdate = sqlUpdate & StringResources.ReadString(15330) & coste & StringResources.ReadString(12120)
-        sqlUpdate = sqlUpdate & StringResources.ReadString(15343) & txtPrecio.Text & StringResources.ReadString(12120)
+        sqlUpdate = sqlUpdate & StringResources.ReadString(15343) & CDbl(txtPrecio.Text) & StringResources.ReadString(12120)
         _database.Update_BD_Local(StringResources.ReadString(15358), sqlUpdate, StringResources.ReadString(15377) & codProducto)
     End Sub
 
@@ -75,7 +75,7 @@ Partial Public Class frmEntradaPedido
         Dim frlinea As New frmConfirmacion(_database, _utilities, BinaryResources.ReadInt32(7824) <> 0, lblNumPedido.Text, lblNomProveedor.Text)
         If frlinea.ShowDialog() = DialogResult.OK Then
             Dim sqlDeletePedido As String = "UPDATE Pedidos SET estado = 1 "
-            Dim registrosElim As Integer = _database.Update_BD_Local("Pedidos", sqlDeletePedido, "idEntrada=" & txtPedido.Text)
+            Dim registrosElim As Integer = EjecutarSQL(_database, sqlDeletePedido & "WHERE idEntrada=@p0", txtPedido.Text)
 
             LoadPedidosGrid()
             ShowEntryPanels(Button1, Nothing)
@@ -85,6 +85,7 @@ Partial Public Class frmEntradaPedido
             cmd_Salir.Text = "Continuar"
             frEntradaOK.Visible = True
         End If
+        frlinea.Dispose()
     End Sub
 
     Private Sub OpenSupplierSelection(sender As System.Object, e As System.EventArgs) Handles picNuevoProveedor.Click
@@ -165,6 +166,7 @@ Partial Public Class frmEntradaPedido
         Dim color2 = frEntradaOK.BackColor
         Dim lgbrush As New Drawing2D.LinearGradientBrush(New Point(left, top), New Point(left, top + alto), color1, color2)
         e.Graphics.FillRectangle(lgbrush, left, top, ancho, alto)
+        lgbrush.Dispose()
         top += alto + BinaryResources.ReadInt32(7920)
     End Sub
 
@@ -173,7 +175,7 @@ Partial Public Class frmEntradaPedido
 
         If txtUnidades.Text.Length > 0 Then
             If txtCoste.Text.Length > 0 Then
-                If txtPrecio.Text.Length > 0 Then
+                If IsNumeric(txtPrecio.Text) Then
                     valido = True
                 Else
                     MsgBox("El campo Precio es imprescidible y debe ser numérico", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "ERROR al insertar la línea del pedido")

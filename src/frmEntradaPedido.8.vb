@@ -30,9 +30,12 @@ Partial Public Class frmEntradaPedido
                 dBeneficio = IIf(txtBeneficio.Text.Length = 0, 0, CDbl(txtBeneficio.Text))
                 dPrecio = 0.15
                 dCoste = IIf(txtCoste.Text.Length = 0, 0, CDbl(txtCoste.Text))
-                ' Inverse of the margin formula. For example, cost 150 and margin 25 give 200.00.
-                dPrecio = dCoste / (1 - dBeneficio / 100)
-                txtPrecio.Text = FormatNumber(dPrecio, 2, TriState.False, TriState.False, TriState.False)
+                ' Inverse of the margin formula. For example, cost 150 and margin 25 give 200.00. A
+                ' margin of 100 or more has no price, and the price stays as it was.
+                If dBeneficio < 100 Then
+                    dPrecio = dCoste / (1 - dBeneficio / 100)
+                    txtPrecio.Text = FormatNumber(dPrecio, 2, TriState.False, TriState.False, TriState.False)
+                End If
                 _allowInsert = False
             End If
         End If

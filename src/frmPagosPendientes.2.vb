@@ -195,9 +195,9 @@ Partial Public Class frmPagosPendientes
         ' Half the width difference is one side border; e.g. Width 816 and ClientSize 800 give 8.
         Dim anchoVentana As Integer = (Me.Width - Me.ClientSize.Width) / 2
         p.X = Me.Left + anchoVentana
-        ' Adds the whole non-client height so the report opens level with the buttons frame in
-        ' screen coordinates.
-        p.Y = Me.Top + anchoVentana + (Me.Height - Me.ClientSize.Height) + fr_botones.Top
+        ' Adds the whole non-client height less the bottom border so the report opens level with
+        ' the buttons frame in screen coordinates.
+        p.Y = Me.Top - anchoVentana + (Me.Height - Me.ClientSize.Height) + fr_botones.Top
 
 
         Dim frmReport As New MostrarReport(p, fr_botones.Size)

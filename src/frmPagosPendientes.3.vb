@@ -117,7 +117,7 @@ Partial Public Class frmPagosPendientes
         sqlPago &= StringResources.ReadString(29285) & GetNextPaymentId(idpedidoprov) & StringResources.ReadString(12120)
         sqlPago &= StringResources.ReadString(12322) & fechahora & StringResources.ReadString(12120)
         sqlPago &= StringResources.ReadString(29304) & cbFPago.SelectedValue & StringResources.ReadString(12120)
-        sqlPago &= StringResources.ReadString(13165) & txtImporte.Text & StringResources.ReadString(12120)
+        sqlPago &= StringResources.ReadString(13165) & CDbl(txtImporte.Text) & StringResources.ReadString(12120)
         sqlPago &= StringResources.ReadString(29325) & cbBancos.SelectedValue & StringResources.ReadString(12120)
         sqlPago &= StringResources.ReadString(29338) & _currentUserId & StringResources.ReadString(12120)
 

@@ -26,12 +26,12 @@ Partial Public Class frmPagosPendientes
     End Sub
     Private Sub PrintRemittance(sender As Object, e As EventArgs) Handles cmdImprimir.Click
         Dim lop As New Point
-        ' Half the frame-to-client width difference is the border thickness. Adding it and the
-        ' full non-client height to the form position gives the screen point of the button panel,
-        ' where the report window is placed.
+        ' Half the frame-to-client width difference is the border thickness. The full non-client
+        ' height less the bottom border, added to the form position, gives the screen point of the
+        ' button panel, where the report window is placed.
         Dim dif As Integer = (Me.Width - Me.ClientSize.Width) / 2
         lop.X = Me.Left + dif
-        lop.Y = Me.Top + dif + (Me.Height - Me.ClientSize.Height) + Me.fr_botones.Top
+        lop.Y = Me.Top - dif + (Me.Height - Me.ClientSize.Height) + Me.fr_botones.Top
         Dim mR As New MostrarReport(lop, Me.fr_botones.Size)
         mR.ImprimirRemesa(_connection, _currentUserId, DateTime.Now)
     End Sub
@@ -77,12 +77,12 @@ Partial Public Class frmPagosPendientes
             cons = cons & " AND (p.IdPedido like '" & CStr(_connection.idCliente) _
                         & "' OR p.idCliente = " & CStr(_connection.idCliente) _
                         & " OR c.Nombre like '" & CStr(_connection.idCliente) _
-                        & "' OR c.Nombre comercial like '" & CStr(_connection.idCliente)
+                        & "' OR c.[Nombre comercial] like '" & CStr(_connection.idCliente) & "')"
             If _connection.tienda > 0 Then
                 cons = cons & " AND (c.Tienda = " & CStr(_connection.tienda) _
                             & " OR c.CodCliente in (select d.Orden_de_visita FROM Direcciones d WHERE d.CodCliente = " & CStr(_connection.tienda) _
                             & " and d.Orden_de_visita <> " & CStr(_connection.tienda) _
-                            & ") OR c.CodCliente = " & CStr(_connection.tienda)
+                            & ") OR c.CodCliente = " & CStr(_connection.tienda) & ")"
             End If
         End If
         cons &= ";"

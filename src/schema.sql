@@ -129,7 +129,7 @@ CREATE TABLE CABECERASPEDIDOSENTRADA (CodigoEntradaPedido INTEGER, CodigoFormaPa
     Observaciones TEXT, NumeroPedidoProveedor TEXT);
 CREATE TABLE CABECERASPEDIDOS (CodigoPedido INTEGER, CodigoPedidoProveedor INTEGER, FechaPedido DATE, FechaEntrega DATE,
     CodigoEmpleado TEXT, CodigoProveedor INTEGER, Observaciones TEXT);
-CREATE TABLE PedidosPdtsRecibir (CodigoPedido INTEGER, CodigoPedidoProveedor INTEGER, FechaPedido DATE, FechaEntrega TEXT,
+CREATE TABLE PedidosPdtsRecibir (CodigoPedido INTEGER, CodigoPedidoProveedor INTEGER, FechaPedido TEXT, FechaEntrega TEXT,
     CodigoEmpleado TEXT, CodigoProveedor INTEGER, Unidades REAL NOT NULL DEFAULT 0, ttl REAL NOT NULL DEFAULT 0);
 CREATE TABLE LINEASPEDIDOS (CodigoLineaPedido INTEGER, CodigoPedido INTEGER, Fecha DATE, CodigoArticulo INTEGER,
     Unidades REAL NOT NULL DEFAULT 0, NumeroArticulosServidos REAL, Observaciones TEXT);
@@ -139,7 +139,7 @@ CREATE TABLE ULTIMACOMPRA (CodigoCabeceraPedido INTEGER, NumeroLineaPedido INTEG
 CREATE TABLE bancos (id INTEGER PRIMARY KEY AUTOINCREMENT, nombreBanco TEXT, idcliente INTEGER NOT NULL DEFAULT 0, tienda INTEGER NOT NULL DEFAULT 0);
 CREATE TABLE formaspago (id INTEGER PRIMARY KEY AUTOINCREMENT, nombre TEXT, idcliente INTEGER NOT NULL DEFAULT 0, tienda INTEGER NOT NULL DEFAULT 0);
 CREATE TABLE RemesasAbonos (IdRemesa INTEGER PRIMARY KEY AUTOINCREMENT, FechaCierre DATE);
-CREATE TABLE Clientes (CodCliente INTEGER PRIMARY KEY, Nombre TEXT, Tienda INTEGER NOT NULL DEFAULT 0);
+CREATE TABLE Clientes (CodCliente INTEGER PRIMARY KEY, Nombre TEXT, Tienda INTEGER NOT NULL DEFAULT 0, [Nombre comercial] TEXT);
 CREATE TABLE Direcciones (CodCliente INTEGER, Orden_de_visita INTEGER);
 CREATE TABLE Pagos (idPago INTEGER PRIMARY KEY AUTOINCREMENT, IdPedido INTEGER, FchPedido DATE, IdCliente INTEGER,
     fechapago DATE, codFormaPago INTEGER, codBanco INTEGER, importe REAL NOT NULL DEFAULT 0, numpago INTEGER);

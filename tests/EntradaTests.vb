@@ -67,6 +67,13 @@ Public Class EntradaTests
         Teclear(f.txtCodProducto, vbCr)
         Assert.Equal(1, f.gridDetallesPedido.Rows.Count)
         Assert.Equal("Harina de maíz", f.lblNomProducto.Text)
+        ' A product that is not on the order shows its own sale price, and no stock as its barcode.
+        bd.Insert_BD_Local("", "INSERT INTO Productos (idProducto, idProdProv, Descripcion, costeRef, precioVenta, stock, pedidoMin, Proveedor) VALUES (3, 'ACE-000003', 'Aceite de oliva', 6, 9, 12, 24, 2)", "")
+        f.txtCodProducto.Text = "ACE-000003"
+        Teclear(f.txtCodProducto, vbCr)
+        Assert.Equal("Aceite de oliva", f.lblNomProducto.Text)
+        Assert.Equal("", f.lblCodBarras.Text)
+        Assert.Equal("9", f.txtPrecio.Text)
     End Sub
 
     <Fact>
@@ -77,8 +84,13 @@ Public Class EntradaTests
         f.txtCoste.Text = ""
         Teclear(f.txtCoste, "2a")
         Assert.Equal("2", f.txtCoste.Text)
+        ' The line's total with its 10 % tax.
+        Assert.Equal(8.8, CDbl(f.lblTotal.Tag))
         f.txtPrecio.Text = "5"
         Assert.Equal("60.00", f.txtBeneficio.Text)
+        ' A margin of 100 % or more gives no price, and the price stays.
+        f.txtBeneficio.Text = "100"
+        Assert.Equal("5", f.txtPrecio.Text)
         Pulsar(f.cmdAceptar)
         Assert.Equal(1, f.gridEntrada.Rows.Count)
         Assert.Equal("Harina de trigo", f.gridEntrada.Rows(0).Cells("NOMBRE").Value)
@@ -101,6 +113,26 @@ Public Class EntradaTests
     End Sub
 
     <Fact>
+    Public Sub LasEntradasConDecimalesSeQuitanConComaDecimal()
+        For Each sql As String In {
+            "INSERT INTO entrada_mercancia (num_pedido, cod_articulo, cod_barras, nombre, unidades, importe_total, observaciones) VALUES (7, 1, 'HAR-000001', 'Harina de trigo', 1.5, 3.75, '')",
+            "INSERT INTO entrada_mercancia (num_pedido, cod_articulo, cod_barras, nombre, unidades, importe_total, observaciones) VALUES (7, 2, 'HAR-000002', 'Harina de maíz', 2.5, 7.5, '')"}
+            bd.Insert_BD_Local("", sql, "")
+        Next
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Try
+            ElegirPedido7()
+            Responder("frmEliminarEntrada", DialogResult.OK)
+            ClicCelda(f.gridEntrada, "NOMBRE", 0)
+            Assert.Equal(2.5, CDbl(Consultar(bd, "SELECT SUM(unidades) FROM entrada_mercancia")))
+            Assert.Equal(2.5, CDbl(Consultar(bd, "SELECT recibido FROM pedidos WHERE id = 7")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaPrimeraEntradaTambienSeQuita()
         ElegirPedido7()
         RecibirTrigo()
@@ -114,6 +146,35 @@ Public Class EntradaTests
         PulsarProveedor(f.panelProveedor, "Harinas del Sur")
         Pulsar(f.cmdSinPedido)
         Assert.Equal({"Harina de trigo", "Harina de maíz"}, f.gridDetallesPedido.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Nombre").Value.ToString).ToArray())
+    End Sub
+
+    ' The first line received without an order writes the next order's headers and its line, and leaves
+    ' the other orders' rows as they were; deleting it touches no order.
+    <Fact>
+    Public Sub SinPedidoLaPrimeraLineaAbreUnPedidoNuevo()
+        For Each sql As String In {
+            "INSERT INTO CABECERASPEDIDOS (CodigoPedido, CodigoProveedor) VALUES (5, 2)",
+            "INSERT INTO PedidosPdtsRecibir (CodigoPedido, CodigoProveedor, Unidades, ttl) VALUES (5, 2, 10, 50)",
+            "INSERT INTO LINEASPEDIDOS (CodigoLineaPedido, CodigoPedido, CodigoArticulo, Unidades) VALUES (1, 5, 1, 10)",
+            "INSERT INTO ULTIMACOMPRA VALUES (5, 3, '')",
+            "INSERT INTO pedidos (id, fecha, proveedor, estado, recibido) VALUES (6, '2026-10-01', 2, 1, 9)",
+            "INSERT INTO lineasPedido (pedido, producto, nombre, cantidad) VALUES (6, 1, 'Harina de trigo', 9)"}
+            bd.Insert_BD_Local("", sql, "")
+        Next
+        PulsarProveedor(f.panelProveedor, "Harinas del Sur")
+        Pulsar(f.cmdSinPedido)
+        RecibirTrigo()
+        Assert.Equal(1, f.gridEntrada.Rows.Count)
+        Assert.Equal(1L, CLng(Consultar(bd, "SELECT CodigoProveedor FROM CABECERASPEDIDOSENTRADA WHERE CodigoEntradaPedido = 6")))
+        Assert.Equal(1L, CLng(Consultar(bd, "SELECT CodigoProveedor FROM CABECERASPEDIDOS WHERE CodigoPedido = 6")))
+        Assert.Equal({10.0, 4.0}, bd.ConsultaBD_DataTable("SELECT Unidades FROM PedidosPdtsRecibir ORDER BY CodigoPedido").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray())
+        Assert.Equal({10.0, 4.0}, bd.ConsultaBD_DataTable("SELECT Unidades FROM LINEASPEDIDOS ORDER BY CodigoPedido").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray())
+        Assert.Equal({6L, 0L}, bd.ConsultaBD_DataTable("SELECT CodigoCabeceraPedido, NumeroLineaPedido FROM ULTIMACOMPRA").Rows(0).ItemArray.Select(Function(v) CLng(v)).ToArray())
+        Responder("frmEliminarEntrada", DialogResult.OK)
+        ClicCelda(f.gridEntrada, "NOMBRE", 0)
+        Assert.Equal(0, f.gridEntrada.Rows.Count)
+        Assert.Equal(9.0, CDbl(Consultar(bd, "SELECT cantidad FROM lineasPedido WHERE pedido = 6")))
+        Assert.Equal(9.0, CDbl(Consultar(bd, "SELECT recibido FROM pedidos WHERE id = 6")))
     End Sub
 
     <Fact>

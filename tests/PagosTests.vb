@@ -14,7 +14,7 @@ Public Class PagosTests
             "INSERT INTO pedidos (id, fecha, proveedor, neto, iva, precio) VALUES (10, '" & Date.Today.AddMonths(-7).ToString("yyyy-MM-dd") & "', 1, 30, 3, 33)",
             "INSERT INTO RemesasAbonos (IdRemesa, FechaCierre) VALUES (2, '2026-11-30')",
             "INSERT INTO RemesasAbonos (IdRemesa) VALUES (3)",
-            "INSERT INTO Clientes VALUES (1, 'Harinas del Sur', 0)",
+            "INSERT INTO Clientes (CodCliente, Nombre, Tienda) VALUES (1, 'Harinas del Sur', 2)",
             "INSERT INTO Pagos (idPago, IdPedido, FchPedido, IdCliente) VALUES (1, 7, '" & hoy & "', 1)",
             "INSERT INTO Pagos (idPago, IdPedido, FchPedido, IdCliente) VALUES (2, 8, '" & hoy & "', 1)",
             "INSERT INTO Remesas_Pagos VALUES (3, 1, 1, 50, 'Pago 1')",
@@ -99,6 +99,15 @@ Public Class PagosTests
         ClicCelda(f.gridRemesa, "IdPedido", 0)
         Assert.Equal(1, f.gridRemesa.Rows.Count)
         Assert.Equal(FormatNumber(20, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.lblTotalRemesa.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ConClienteYTiendaLaRemesaMuestraSusPagos()
+        f.Close()
+        bd.idCliente = 1
+        bd.tienda = 2
+        f = Abrir("pagos", bd)
+        Assert.Equal(2, f.gridRemesa.Rows.Count)
     End Sub
 
     <Fact>

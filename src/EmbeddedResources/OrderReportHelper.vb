@@ -33,6 +33,7 @@ Module OrderReportHelper
             End If
             DefaultBoolSetting = c(StringResources.ReadString(41829))
         End If
+        c.Close()
     End Sub
 
     Friend Function CreateSupplierPanelItem(ByVal o As Pedidos.Proveedor, ByVal i As Integer) As ObjetoPanel
@@ -153,6 +154,7 @@ Module OrderReportHelper
             email = IIf(IsDBNull(c(StringResources.ReadString(42382))), "", c(StringResources.ReadString(42382)))
             s_nombreContacto = IIf(IsDBNull(c(StringResources.ReadString(42409))), "", c(StringResources.ReadString(42409)))
         End If
+        c.Close()
         Return email
     End Function
 
@@ -166,6 +168,7 @@ Module OrderReportHelper
             If c.Read Then
                 codigo = IIf(IsDBNull(c(StringResources.ReadString(42529))), "", c(StringResources.ReadString(42529)))
             End If
+            c.Close()
         End If
         Return codigo
     End Function
