@@ -38,9 +38,9 @@ Partial Public Class frmEntradaPedido
 
     End Function
 
-    Private Sub OnCodeKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtEntrega.KeyPress
+    Private Sub OnDeliveryKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtEntrega.KeyPress
         ' Enter (character 13) in the delivery box moves focus to the product code.
-        If e.KeyChar = Convert.ToChar(13) Then txtCodProducto.Focus()
+        If e.KeyChar = Convert.ToChar(Keys.Return) Then txtCodProducto.Focus()
     End Sub
 
     Private Sub PaintBackgroundWhite(sender As Object, e As EventArgs) Handles txtUnidades.LostFocus, txtCoste.LostFocus,
@@ -57,7 +57,7 @@ Partial Public Class frmEntradaPedido
     Private Sub ConfirmEntry(sender As Object, e As EventArgs) Handles cmdAceptar.Click
         If gridDetallesPedido.CurrentRow IsNot Nothing Then
             If ValidateEntryInput() Then
-                Dim lEntradaOk As Boolean = 1
+                Dim lEntradaOk As Boolean = True
                 ' An order id of 0 means no order exists yet. The first confirmed line creates the
                 ' headers, and later lines reuse the same ids.
                 If _currentOrderId = 0 Then
@@ -75,22 +75,22 @@ Partial Public Class frmEntradaPedido
                     ' started, only while frDetallesPedido or frEntrada still shares its position
                     ' with frPedidos.
                     If frDetallesPedido.Top = frPedidos.Top Or frEntrada.Left = frPedidos.Left Then
-                        frPedidos.Visible = 1
-                        frEntrada.Visible = 1
-                        cmdImprimir.Visible = 1
-                        cmdCerrarPedido.Visible = 1
-                        tmrSubeDetallesPedido.Enabled = 1
+                        frPedidos.Visible = True
+                        frEntrada.Visible = True
+                        cmdImprimir.Visible = True
+                        cmdCerrarPedido.Visible = True
+                        tmrSubeDetallesPedido.Enabled = True
                     End If
-                    Panel6.Visible = 1
+                    Panel6.Visible = True
                     txtNombre.Text = ""
                     txtCodProducto.Text = ""
                     txtCodProducto.Focus()
 
-                    frDatosProducto.Visible = 1
+                    frDatosProducto.Visible = True
                     Label21.Text = "LINEA AÑADIDA AL PEDIDO"
-                    frEntradaOK.Visible = 1
+                    frEntradaOK.Visible = True
                 Else
-                    Dim intResult = MsgBox("Algun dato no se ha introducido correctamente...", 1, "Error")
+                    MsgBox("Algun dato no se ha introducido correctamente...", MsgBoxStyle.OkCancel, "Error")
                 End If
             End If
         End If
@@ -124,7 +124,7 @@ Partial Public Class frmEntradaPedido
     ''' succeeds, and the result is True only when the first and the last are written.
     ''' </summary>
     Private Function SaveOrder() As Boolean
-        SaveOrder = 0
+        SaveOrder = False
         Dim sSQL As String = ""
         _currentEntryId = NextSequenceNumber()
 
@@ -141,7 +141,7 @@ Partial Public Class frmEntradaPedido
         If _database.Insert_BD_Local("CABECERASPEDIDOSENTRADA", sSQL, "") Then
             sSQL = "INSERT INTO CABECERASPEDIDOS(CodigoPedido,CodigoPedidoProveedor, FechaPedido,FechaEntrega,CodigoEmpleado,CodigoProveedor,Observaciones)" _
                 & "VALUES(" & _currentEntryId & "," & _currentEntryId & ",'" _
-                & System.DateTime.Now.ToString(_databaseEngine) & "',GetDate()"
+                & System.DateTime.Now.ToString(_dateFormat) & "',GetDate()"
             sSQL = sSQL & ",'" & EmbeddedResources.OrderReportHelper.EmployeePermissions.codigo & "'," & _currentSupplier.codigo
 
             sSQL = sSQL & ",''"
@@ -156,7 +156,7 @@ Partial Public Class frmEntradaPedido
             sSQL = sSQL & ")"
 
             If _database.Insert_BD_Local("PedidosPdtsRecibir", sSQL, "") = 1 Then
-                SaveOrder = 1
+                SaveOrder = True
             End If
         End If
 
@@ -177,7 +177,7 @@ Partial Public Class frmEntradaPedido
             Dim sqlExiste = "Select * From ULTIMACOMPRA"
             _database.Update_BD_Local("ULTIMACOMPRA", sq, sqlExiste)
         Else
-            Dim r = _database.Insert_BD_Local("ULTIMACOMPRA", "INSERT INTO ULTIMACOMPRA VALUES(1)", "")
+            _database.Insert_BD_Local("ULTIMACOMPRA", "INSERT INTO ULTIMACOMPRA VALUES(1)", "")
         End If
     End Function
 
@@ -190,11 +190,11 @@ Partial Public Class frmEntradaPedido
         Dim sSQLu As String = "UPDATE PedidosPdtsRecibir SET Unidades=Unidades+" & Str(unidades) & "" _
             & ",ttl=ttl+" & Str(importe) & " WHERE CodigoPedido=" & _currentEntryId
         Dim sSQLE As String = "Select * From PedidosPdtsRecibir Where CodigoPedido=" & _currentEntryId
-        Dim i = _database.Update_BD_Local("CABECERASPEDIDOSENTRADA", sSQLu, sSQLE)
+        _database.Update_BD_Local("CABECERASPEDIDOSENTRADA", sSQLu, sSQLE)
 
         sSQLu = "UPDATE LINEASPEDIDOS SET Unidades=Unidades+" & Str(unidades) & " WHERE CodigoPedido=" & _currentEntryId & " AND CodigoArticulo=" & codigoArticulo
         sSQLE = "Select * From PedidosPdtsRecibir Where CodigoPedido=" & _currentEntryId
-        Dim iu = _database.Update_BD_Local("CABECERASPEDIDOS", sSQLu, sSQLE)
+        _database.Update_BD_Local("CABECERASPEDIDOS", sSQLu, sSQLE)
 
         Dim c2 As String = "INSERT INTO LINEASPEDIDOS(CodigoLineaPedido,CodigoPedido, Fecha,CodigoArticulo,Unidades,NumeroArticulosServidos,Observaciones)" _
            & "VALUES(" & _currentOrderId & "," & _currentEntryId & ",getDate()"
@@ -204,7 +204,7 @@ Partial Public Class frmEntradaPedido
         c2 = c2 & "," & Str(unidades)
         c2 = c2 & ",'" & Replace(observaciones, "'", "''") & "')"
 
-        Dim ii = _database.Insert_BD_Local("LINEASPEDIDOS", c2, "")
+        _database.Insert_BD_Local("LINEASPEDIDOS", c2, "")
         _database.Update_BD_Local("ULTIMACOMPRA", "UPDATE ULTIMACOMPRA SET NumeroLineaPedido=" & _currentOrderId, "Select * From UltimaCompra Where CodigoArticulo='" & Replace(txtPedido.Text, "'", "''") & "'")
 
     End Sub

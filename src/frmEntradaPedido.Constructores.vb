@@ -23,17 +23,17 @@ Partial Public Class frmEntradaPedido
     ''' <param name="_ut">necesita objeto utilidades</param>
     ''' <param name="_empAcceso">objeto permisos empleado del que llama</param>
     ''' <param name="_numpedido">si ya trace el pedido</param>
-    Public Sub New(_bd As ConexionBD.ConexionBD, _ut As Utilidades.Utilidades1, _empAcceso As PermisosEmpleado.PermisosEmpleado, Optional _numpedido As Long = -1)
-        _databaseEngine = StringResources.ReadString(16610)
-        _longValueOne = BinaryResources.ReadInt32(8104)
+    Public Sub New(_bd As ConexionBD.ConexionBD, _ut As Utilidades.Utilidades1, _empAcceso As PermisosEmpleado.PermisosEmpleado, Optional _numpedido As Long = ID_PEDIDO_NULO)
+        _dateFormat = StringResources.ReadString(16610)
+        _requestedOrderId = BinaryResources.ReadInt32(8104)
         _currentOrderId = BinaryResources.ReadInt32(8108)
         _currentEntryId = BinaryResources.ReadInt32(8112)
         _allowEdit = CBool(BinaryResources.ReadInt32(8116))
         _highlightStep = BinaryResources.ReadInt32(8120)
         _currentSupplier = New Proveedor(CStr(BinaryResources.ReadInt32(8124)), StringResources.ReadString(6962))
         _bindingSource = New BindingSource
-        _allowInsert = CBool(BinaryResources.ReadInt32(8128))
-        _allowDelete = CBool(BinaryResources.ReadInt32(8132))
+        _calculatingPrice = CBool(BinaryResources.ReadInt32(8128))
+        _calculatingProfit = CBool(BinaryResources.ReadInt32(8132))
         InitializeComponent()
         _utilities = _ut
         _database = _bd
@@ -41,22 +41,22 @@ Partial Public Class frmEntradaPedido
         ' earlier one set.
         OrderReportHelper.EmployeePermissions = _empAcceso
         ' Replaces the value read just above; the default of -1 means no order was passed in.
-        _longValueOne = _numpedido
+        _requestedOrderId = _numpedido
         ' Must run after the connection and utilities are assigned, because the layout step reads
         ' both.
         InitializeLayout()
     End Sub
     Public Sub New()
-        _databaseEngine = StringResources.ReadString(16610)
-        _longValueOne = BinaryResources.ReadInt32(8136)
+        _dateFormat = StringResources.ReadString(16610)
+        _requestedOrderId = BinaryResources.ReadInt32(8136)
         _currentOrderId = BinaryResources.ReadInt32(8140)
         _currentEntryId = BinaryResources.ReadInt32(8144)
         _allowEdit = CBool(BinaryResources.ReadInt32(8148))
         _highlightStep = BinaryResources.ReadInt32(8152)
         _currentSupplier = New Proveedor(CStr(BinaryResources.ReadInt32(8156)), StringResources.ReadString(6962))
         _bindingSource = New BindingSource
-        _allowInsert = CBool(BinaryResources.ReadInt32(8160))
-        _allowDelete = CBool(BinaryResources.ReadInt32(8164))
+        _calculatingPrice = CBool(BinaryResources.ReadInt32(8160))
+        _calculatingProfit = CBool(BinaryResources.ReadInt32(8164))
         InitializeComponent()
         _database = ConexionBD.ConexionBD.AbrirConexion
         ' Receives DefaultStringSetting before InitializeLayout may change it for the detected
@@ -67,7 +67,7 @@ Partial Public Class frmEntradaPedido
 
         InitializeLayout()
     End Sub
-    Public Shared ReadOnly Property Instance(_bd As ConexionBD.ConexionBD, _ut As Utilidades.Utilidades1, _empAcceso As PermisosEmpleado.PermisosEmpleado, Optional _numpedido As Long = -1) As frmEntradaPedido
+    Public Shared ReadOnly Property Instance(_bd As ConexionBD.ConexionBD, _ut As Utilidades.Utilidades1, _empAcceso As PermisosEmpleado.PermisosEmpleado, Optional _numpedido As Long = ID_PEDIDO_NULO) As frmEntradaPedido
         Get
             ' Later calls ignore every argument, including the order number, and only bring the
             ' existing form to the front.
@@ -96,7 +96,7 @@ Partial Public Class frmEntradaPedido
         If LCase(_database.conexion.ConnectionString).Contains(StringResources.ReadString(2833)) Or LCase(_database.conexion.ConnectionString).Contains(StringResources.ReadString(2842)) Then
             ' The connection string is lowercased first, so both markers only match if they are
             ' stored in lowercase.
-            _databaseEngine = StringResources.ReadString(2897)
+            _dateFormat = StringResources.ReadString(2897)
         End If
         ' The connection string is uppercased here, so these markers must be uppercase. The first
         ' match wins, and if neither matches, the earlier setting stays.

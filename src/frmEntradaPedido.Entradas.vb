@@ -59,7 +59,7 @@ Partial Public Class frmEntradaPedido
     Private Sub DeleteEntryAndUpdateStock(codigoArticulo As Long, unidades As Double)
 
 
-        Dim res As Integer = _database.Delete_BD_Local("entrada_mercancia",
+        _database.Delete_BD_Local("entrada_mercancia",
                                                     Tablas.EntradaMercancia.num_pedido & "=" & _currentOrderId &
                                                     " AND " & Tablas.EntradaMercancia.cod_articulo & "=" & codigoArticulo &
                                                     " AND " & Tablas.EntradaMercancia.unidades & "=" & Str(unidades))
@@ -91,8 +91,8 @@ Partial Public Class frmEntradaPedido
                               " AND " & Tablas.LineaPedido.cod_articulo & "=" & codigoArticulo)
 
 
-        res = _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla, Tablas.PedidoProveedor.estado & "=" & Str(unidadesSolicitadasPedido),
-                               Tablas.PedidoProveedor.num_himnario & "=" & _currentOrderId)
+        _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla, Tablas.PedidoProveedor.estado & "=" & Str(unidadesSolicitadasPedido),
+                               Tablas.PedidoProveedor.num_pedido & "=" & _currentOrderId)
 
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class frmEntradaPedido
 
         _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla,
                                 Tablas.PedidoProveedor.estado & "=" & Str(cantidad),
-                                Tablas.PedidoProveedor.num_himnario & "=" & _currentOrderId)
+                                Tablas.PedidoProveedor.num_pedido & "=" & _currentOrderId)
     End Sub
 
     Private Function GetNextSequence() As Long
@@ -130,9 +130,9 @@ Partial Public Class frmEntradaPedido
 
         If dr.Read Then
             ultEntrada = dr("id")
-            Dim res As Integer = _database.Update_BD_Local("num_actuales", "num_entrada=" & ultEntrada + 1, "id")
+            _database.Update_BD_Local("num_actuales", "num_entrada=" & ultEntrada + 1, "id")
         Else
-            Dim res As Integer = _database.Insert_BD_Local("num_actuales", "DEFAULT", "")
+            _database.Insert_BD_Local("num_actuales", "DEFAULT", "")
 
         End If
 
@@ -167,9 +167,9 @@ Partial Public Class frmEntradaPedido
     Private Sub CheckSupplier(sender As Object, e As EventArgs) Handles cmdSinPedido.Click
 
         ' Supplier code 20000 is refused the same way as having no supplier.
-        If _currentSupplier Is Nothing OrElse CDbl(_currentSupplier.codigo) = 20000 Then
+        If _currentSupplier Is Nothing OrElse _currentSupplier.codigo = 20000 Then
 
-            Dim r As MsgBoxResult = MsgBox("No hay pedido abierto", MsgBoxStyle.Exclamation, "Compras sin pedido.")
+            MsgBox("No hay pedido abierto", MsgBoxStyle.Exclamation, "Compras sin pedido.")
             frProveedores.BackColor = Color.PowderBlue
             ' Resetting the step makes the blink always run its full cycle.
             _highlightStep = 0
@@ -238,7 +238,7 @@ Partial Public Class frmEntradaPedido
             unidades = Me.txtUnidades.Text
         End If
 
-        Dim iva As Double = txtCoste.Tag()
+        Dim iva As Double = txtCoste.Tag
         ' Tag holds the amount with its tax, rounded to 2 places, while the label text shows the
         ' pre-tax amount. Example: 3 units at 10.00 with Tag 21 gives text 30.00 and Tag 36.3.
         coste_final = unidades * pvd * (1 + iva / 100)
@@ -250,7 +250,7 @@ Partial Public Class frmEntradaPedido
     End Sub
 
     Private Sub OnProductCodeChanged(sender As Object, e As EventArgs) Handles txtCodProducto.TextChanged
-        FilterEntries(txtCodProducto.Text, CANT_POR_DEFECTO)
+        FilterOrderLines(txtCodProducto.Text, CANT_POR_DEFECTO)
     End Sub
 
     Private Sub LoadEntries()

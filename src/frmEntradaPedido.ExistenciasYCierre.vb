@@ -74,8 +74,8 @@ Partial Public Class frmEntradaPedido
     Private Sub ConfirmCloseOrder(sender As Object, e As EventArgs) Handles cmdCerrarPedido.Click
         Dim frlinea As New frmConfirmacion(_database, _utilities, BinaryResources.ReadInt32(7824) <> 0, lblNumPedido.Text, lblNomProveedor.Text)
         If frlinea.ShowDialog() = DialogResult.OK Then
-            Dim sqlDeletePedido As String = "UPDATE Pedidos SET estado = 1 "
-            Dim registrosElim As Integer = EjecutarSQL(_database, sqlDeletePedido & "WHERE idEntrada=@p0", txtPedido.Text)
+            Dim sqlCerrarPedido As String = "UPDATE Pedidos SET estado = 1 "
+            EjecutarSQL(_database, sqlCerrarPedido & "WHERE idEntrada=@p0", txtPedido.Text)
 
             LoadPedidosGrid()
             ShowEntryPanels(Button1, Nothing)
@@ -88,7 +88,7 @@ Partial Public Class frmEntradaPedido
         frlinea.Dispose()
     End Sub
 
-    Private Sub OpenSupplierSelection(sender As System.Object, e As System.EventArgs) Handles picNuevoProveedor.Click
+    Private Sub OpenNewSupplier(sender As System.Object, e As System.EventArgs) Handles picNuevoProveedor.Click
         Dim frActualizarProveedor As Proveedores.frmPrincipal = Proveedores.frmPrincipal.Instance(_database, _utilities, OrderReportHelper.EmployeePermissions, BinaryResources.ReadInt32(7836) <> 0)
         If frActualizarProveedor.ShowDialog() = DialogResult.OK Then
             LoadProveedorPanels()
@@ -193,12 +193,12 @@ Partial Public Class frmEntradaPedido
     End Function
 
     Private Sub SearchProductByName(sender As System.Object, e As System.EventArgs) Handles txtNombre.TextChanged
-        FilterEntries(txtNombre.Text, StringResources.ReadString(7157))
+        FilterOrderLines(txtNombre.Text, StringResources.ReadString(7157))
     End Sub
 
     Private Sub OnSearchKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNombre.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
-            Dim seleccionada As Integer = FilterEntries(txtNombre.Text, StringResources.ReadString(7157))
+            FilterOrderLines(txtNombre.Text, StringResources.ReadString(7157))
             CargarProductosPedidos()
         End If
     End Sub

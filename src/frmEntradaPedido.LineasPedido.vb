@@ -33,7 +33,7 @@ Partial Public Class frmEntradaPedido
     End Sub
 
     'Filtro las líneas del pedido por el código del producto
-    Private Function FilterEntries(ByVal codigoProducto As String, ByVal tipoBusquedaProducto As String) As Integer
+    Private Function FilterOrderLines(ByVal codigoProducto As String, ByVal tipoBusquedaProducto As String) As Integer
         Dim numLineas As Integer
         ' Nothing has been loaded yet, so there is nothing to filter.
         If _bindingSource.DataSource Is Nothing Then
@@ -124,12 +124,12 @@ Partial Public Class frmEntradaPedido
         End If
     End Function
 
-    Private Sub ShowProductInfo(ByVal codigoLinea As Long, ByVal nombreProducto As String, ByVal codBarras As String, ByVal unidades As Double, ByVal coste As Double, ByVal precio As Double, ByVal conIva As Double, ByVal costeSinIva As Double)
+    Private Sub ShowProductInfo(ByVal codigoLinea As Long, ByVal nombreProducto As String, ByVal codBarras As String, ByVal unidades As Double, ByVal coste As Double, ByVal precio As Double, ByVal conIva As Double, ByVal porcIva As Double)
         Dim unidadesFinales As Double = unidades
         ' When the line is fully received, only the warning is shown and the product panel stays
         ' as it was.
         If ComputeRemainingQuantity(codigoLinea, unidades, unidadesFinales) Then
-            Dim res As MsgBoxResult = MsgBox(gtxtPedMsgProductoPedidosDiferencias, vbOKOnly, gTituloXML)
+            MsgBox(gtxtPedMsgProductoPedidosDiferencias, vbOKOnly, gTituloXML)
             Exit Sub
         End If
         cmdSinPedido.Visible = False
@@ -137,7 +137,7 @@ Partial Public Class frmEntradaPedido
         Panel6.Visible = True
         lblNomProducto.Text = nombreProducto
         lblCodBarras.Text = codBarras
-        ' The Tags keep the line code, the price with VAT and the cost without VAT, which the
+        ' The Tags keep the line code, the price with VAT and the VAT percentage, which the
         ' visible text does not show.
         lblCodBarras.Tag = codigoLinea
         txtUnidades.Text = unidadesFinales
@@ -145,7 +145,7 @@ Partial Public Class frmEntradaPedido
         ' The total is remaining units times cost, so 7 units at 2.5 gives 17.5 before formatting.
         lblTotal.Text = FormatNumber(unidadesFinales * coste, cDecimalesRedondeoPrecios, TriState.True, TriState.True, TriState.True)
         lblTotal.Tag = conIva
-        txtCoste.Tag = costeSinIva
+        txtCoste.Tag = porcIva
         txtPrecio.Text = FormatNumber(precio, OrderReportHelper.DefaultIntSetting, TriState.True, TriState.True, TriState.True)
         txtObservaciones.Text = ""
         ' The timer grows the panel and moves focus to the units box when it finishes.
@@ -158,7 +158,7 @@ Partial Public Class frmEntradaPedido
 
     Private Sub HandleCodeKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodProducto.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Return) Then
-            Dim res As Integer = FilterEntries(txtCodProducto.Text, gtxtFrmPedTipoBusquedaCodBarras)
+            FilterOrderLines(txtCodProducto.Text, gtxtFrmPedTipoBusquedaCodBarras)
             CargarProductosPedidos()
         End If
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class frmEntradaPedido
         e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DefaultIntSetting)
     End Sub
 
-    Private Sub HandlePriceKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCoste.KeyPress
+    Private Sub HandleCostKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCoste.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Tab) Then
             txtPrecio.Focus()
             Exit Sub
@@ -200,8 +200,8 @@ Partial Public Class frmEntradaPedido
         ' When no lines match, the product is looked up on its own, and a code above 0 means it
         ' was found.
         If gridDetallesPedido.Rows.Count = 0 Then
-            Dim strproveedor As String = ""
-            Dim codigoLinea As String = ""
+            Dim nombreProducto As String = ""
+            Dim codBarras As String = ""
             Dim unidades As Double = 0
             Dim coste As Double = 0
             Dim precio As Double = 0
@@ -210,11 +210,11 @@ Partial Public Class frmEntradaPedido
             ' below takes the cost and the price. Stock and minimum order units are not shown.
             Dim existencias As String = ""
             Dim unidadesMinimo As Double = 0
-            Dim codigoPedido As Long = LoadProductData(strproveedor, existencias, unidades, unidadesMinimo, coste)
-            If codigoPedido > 0 Then
+            Dim codigoProducto As Long = LoadProductData(nombreProducto, existencias, unidades, unidadesMinimo, coste)
+            If codigoProducto > 0 Then
                 ' Units 20 with PrecioCompra 150 gives 30.
                 precio = (unidades * PrecioCompra) / 100
-                ShowProductInfo(codigoPedido, strproveedor, codigoLinea, 0, unidades, coste, precio, PrecioCompra)
+                ShowProductInfo(codigoProducto, nombreProducto, codBarras, 0, unidades, coste, precio, PrecioCompra)
             End If
         ElseIf gridDetallesPedido.Rows.Count = 1 Then
             Dim fila As DataGridViewRow = gridDetallesPedido.Rows(0)

@@ -6,9 +6,9 @@ Partial Public Class frmEntradaPedido
     Inherits System.Windows.Forms.Form
 
     Private Sub CalculateProfit(sender As Object, e As EventArgs) Handles txtPrecio.TextChanged
-        If Not _allowInsert Then
+        If Not _calculatingPrice Then
             If txtPrecio.Text.Length > 0 And txtCoste.Text.Length > 0 Then
-                _allowDelete = True
+                _calculatingProfit = True
                 Dim dBeneficio, dPrecio, dCoste As Double
                 dBeneficio = 0.15
                 dPrecio = IIf(txtPrecio.Text.Length = 0, 0, CDbl(txtPrecio.Text))
@@ -18,14 +18,14 @@ Partial Public Class frmEntradaPedido
                 If dPrecio > 0 Then dBeneficio = 100.0 * (dPrecio - dCoste) / dPrecio
                 ' No grouping separators, so CDbl can read the text back in the other handler.
                 txtBeneficio.Text = FormatNumber(dBeneficio, 2, TriState.False, TriState.False, TriState.False)
-                _allowDelete = False
+                _calculatingProfit = False
             End If
         End If
     End Sub
     Private Sub CalculatePrice(sender As Object, e As EventArgs) Handles txtBeneficio.TextChanged
-        If Not _allowDelete Then
+        If Not _calculatingProfit Then
             If txtBeneficio.Text.Length > 0 And txtCoste.Text.Length > 0 Then
-                _allowInsert = True
+                _calculatingPrice = True
                 Dim dBeneficio, dPrecio, dCoste As Double
                 dBeneficio = IIf(txtBeneficio.Text.Length = 0, 0, CDbl(txtBeneficio.Text))
                 dPrecio = 0.15
@@ -36,7 +36,7 @@ Partial Public Class frmEntradaPedido
                     dPrecio = dCoste / (1 - dBeneficio / 100)
                     txtPrecio.Text = FormatNumber(dPrecio, 2, TriState.False, TriState.False, TriState.False)
                 End If
-                _allowInsert = False
+                _calculatingPrice = False
             End If
         End If
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class frmEntradaPedido
     ''' Records on close that this instance is closed, so a later access does not reuse this form.
     ''' </summary>
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        _defaultInstance = InstanceDefaults.ClosedValue
+        _defaultInstance = Nothing
     End Sub
     ''' <summary>
     ''' LoadPedidosGrid reads _currentSupplier.codigo, so _currentSupplier must already hold a
@@ -25,12 +25,12 @@ Partial Public Class frmEntradaPedido
         ClearEntryFields()
         ' When an order number was passed in, this shows every supplier's orders and selects the
         ' grid row whose codPedido matches, as if the row were clicked.
-        If _longValueOne > 0 Then
+        If _requestedOrderId > 0 Then
 
             RefreshProveedorView()
 
             For Each dgvrow As DataGridViewRow In gridPedidos.Rows
-                If dgvrow.Cells("codPedido").Value = _longValueOne Then
+                If dgvrow.Cells("codPedido").Value = _requestedOrderId Then
                     ' Reuses the click handler. That handler reads CurrentRow, not the row index
                     ' in these event args, so the row is made current first.
                     gridPedidos.CurrentCell = dgvrow.Cells("codPedido")
@@ -72,15 +72,15 @@ Partial Public Class frmEntradaPedido
 
         ' Stacks Panel1 under the header and the buttons under Panel1. For example, a header 100
         ' px high and Panel1 400 px high give tops of 106 and 506.
-        Me.Panel1.Top = Me.fr_cabecera.Height + 6
-        Me.fr_botones.Top = Me.fr_cabecera.Height + Panel1.Height + 6
+        Me.Panel1.Top = Me.fr_cabecera.Height + GAP_PANELES
+        Me.fr_botones.Top = Me.fr_cabecera.Height + Panel1.Height + GAP_PANELES
 
         Me.txtBeneficio.Left = Me.Label29.Left + Me.Label29.Width + 6
         Me.lblTotal.Left = Me.Label17.Left
     End Sub
 
     Private Sub OpenYoutube(sender As Object, e As EventArgs) Handles cmdYoutube.Click
-        Dim p As Process = Process.Start(RUTA_YOUTUBE)
+        Process.Start(RUTA_YOUTUBE)
     End Sub
 
     Private Sub ClearEntryFields()
@@ -123,10 +123,10 @@ Partial Public Class frmEntradaPedido
         ' Sorts by nomProveedor.
         sql = sql & " order by 2"
 
-        Dim dtrPartidas As DataTableReader = _database.ConsultaBD_DataTableReader(sql)
-        While dtrPartidas.Read
+        Dim dtrProveedores As DataTableReader = _database.ConsultaBD_DataTableReader(sql)
+        While dtrProveedores.Read
 
-            prov = New Proveedor(dtrPartidas.Item("codProveedor").ToString, dtrPartidas.Item("nomProveedor").ToString)
+            prov = New Proveedor(dtrProveedores.Item("codProveedor").ToString, dtrProveedores.Item("nomProveedor").ToString)
             Me.objpanel_Prov = OrderReportHelper.CreateSupplierPanelItem(prov, columnas)
             AddHandler Me.objpanel_Prov.ClickBoton, AddressOf SelectProveedor
             Listado.Add(Me.objpanel_Prov)
@@ -137,8 +137,7 @@ Partial Public Class frmEntradaPedido
         panelProveedor.MostrarLista(Listado)
     End Sub
     Private Sub SelectProveedor(sender As Object, obj As Object)
-        Dim objpanel As New ObjetoPanel
-        objpanel = CType(obj, ObjetoPanel)
+        Dim objpanel As ObjetoPanel = CType(obj, ObjetoPanel)
         _currentSupplier = CType(objpanel.Valor, Proveedor)
 
         RefreshProveedorView()
@@ -176,7 +175,7 @@ Partial Public Class frmEntradaPedido
             str(2) = ".pdf en el directorio "
             str(3) = Application.StartupPath
             str(4) = LOCAL_AYUDA_10
-            Dim resp As MsgBoxResult = MsgBox(String.Concat(str), MsgBoxStyle.Information, TITLE_APP)
+            MsgBox(String.Concat(str), MsgBoxStyle.Information, TITLE_APP)
         End If
 
     End Sub

@@ -17,7 +17,7 @@ Partial Public Class frmEntradaPedido
     ''' Holds Nothing, not an empty string, until assigned, so comparisons or method calls on it
     ''' before then must allow for Nothing.
     ''' </summary>
-    Private _databaseEngine As String
+    Private _dateFormat As String
 
     ''' <summary>
     ''' Both helper references are Nothing until assigned, and any member call on them before that
@@ -41,7 +41,7 @@ Partial Public Class frmEntradaPedido
     ''' These Long fields start at zero until assigned, so code that reads them before an order or
     ''' entry has been chosen gets 0, not an error.
     ''' </summary>
-    Private _longValueOne As Long
+    Private _requestedOrderId As Long
     Private _currentOrderId As Long
     Private _currentEntryId As Long
     ''' <summary>
@@ -64,10 +64,10 @@ Partial Public Class frmEntradaPedido
     'Definimos el bindingSource donde se cargarán los datos del panel
     Private _bindingSource As System.Windows.Forms.BindingSource
     ''' <summary>
-    ''' Like the edit flag, inserting and deleting start as False and stay off until code enables
-    ''' them.
+    ''' True while CalculatePrice writes the price or CalculateProfit writes the margin, so the
+    ''' other box's handler does not answer back.
     ''' </summary>
-    Private _allowInsert As Boolean
-    Private _allowDelete As Boolean
+    Private _calculatingPrice As Boolean
+    Private _calculatingProfit As Boolean
 
 End Class

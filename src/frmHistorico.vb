@@ -148,7 +148,7 @@ Partial Public Class frmHistorico
         End If
     End Sub
 
-    Private Sub OpenSupplierSelection(sender As Object, e As EventArgs) Handles picNuevoProveedor.Click
+    Private Sub OpenNewSupplier(sender As Object, e As EventArgs) Handles picNuevoProveedor.Click
         Dim frActualizarProveedor As Proveedores.frmPrincipal = Proveedores.frmPrincipal.Instance(_database, _utilities, OrderReportHelper.EmployeePermissions, True)
         If frActualizarProveedor.ShowDialog() = DialogResult.OK Then
             LoadProveedorPanels()

@@ -55,7 +55,7 @@ Public Class frmHistoricoRemesas
     End Sub
 
     Private Sub frmHistoricoRemesas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        _cachedInstance = InstanceDefaults.ClosedValue
+        _cachedInstance = Nothing
     End Sub
 
 #Region "Código del Diseñador"

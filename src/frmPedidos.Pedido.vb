@@ -25,9 +25,9 @@ Partial Public Class frmPedidos
         FormColoring.Colorer.ColorearFormulario(Me)
 
         'Como en las demás pantallas: Panel1 bajo la cabecera y la barra de botones bajo Panel1, todo dentro del formulario
-        Panel1.Location = New Point(ClientSize.Width - Panel1.Width, fr_cabecera.Height + 6)
+        Panel1.Location = New Point(ClientSize.Width - Panel1.Width, fr_cabecera.Height + GAP_PANELES)
         Panel1.Height = ClientSize.Height - Panel1.Top - fr_botones.Height
-        fr_botones.Top = fr_cabecera.Height + Panel1.Height + 6
+        fr_botones.Top = fr_cabecera.Height + Panel1.Height + GAP_PANELES
     End Sub
 
     'Deja el formulario listo para un pedido nuevo
@@ -185,7 +185,7 @@ Partial Public Class frmPedidos
         If gridProductos.CurrentRow Is Nothing OrElse Not comprobarUnidades(txtUnidades.Text) Then Exit Sub
         Dim fila As DataGridViewRow = gridProductos.CurrentRow
         Dim iva As Double = IIf(IsDBNull(fila.Cells(FLD_PROD_IVA).Value), 0, fila.Cells(FLD_PROD_IVA).Value)
-        gridPedido.Rows.Add(_currentSupplierId, lblNomProducto.Text, aNumero(txtUnidades.Text), aNumero(txtUnidades.Text) * aNumero(txtCoste.Text), iva)
+        gridPedido.Rows.Add(_currentProductId, lblNomProducto.Text, aNumero(txtUnidades.Text), aNumero(txtUnidades.Text) * aNumero(txtCoste.Text), iva)
         frDatosProducto.Visible = False
         calcularTotales()
     End Sub
@@ -242,7 +242,7 @@ Partial Public Class frmPedidos
 
     'El total de la línea sigue a las unidades y al coste
     Private Sub CalcularTotalLinea(sender As Object, e As EventArgs) Handles txtUnidades.TextChanged, txtCoste.TextChanged
-        lblTotal.Text = FormatNumber(aNumero(txtUnidades.Text) * aNumero(txtCoste.Text), 2)
+        lblTotal.Text = FormatNumber(aNumero(txtUnidades.Text) * aNumero(txtCoste.Text), cDecimalesRedondeoPrecios)
     End Sub
 
 End Class

@@ -12,7 +12,7 @@ Imports EmbeddedResources
 Partial Public Class frmPedidos
     Inherits System.Windows.Forms.Form
 
-    Dim _currentSupplierId As Int64 = MyGlobals.Enums.ID_PRODUCTO_NULO  'El producto actualmente seleccionado por el usuario en la tabla de productos
+    Dim _currentProductId As Int64 = MyGlobals.Enums.ID_PRODUCTO_NULO  'El producto actualmente seleccionado por el usuario en la tabla de productos
     Dim _currentOrderId As Int64 = MyGlobals.Enums.ID_PEDIDO_NULO
 
     Friend WithEvents objpanel_Prov As ObjetoPanel
@@ -121,7 +121,7 @@ Partial Public Class frmPedidos
         ' GAP_PANELES leaves a margin at the bottom so the end-of-order panel does not reach the
         ' frame edge.
         frFinPedido.Height = frDetallesPedido.Height - gridPedido.Top - GAP_PANELES
-        frFinPedido.Visible = VISIBLE
+        frFinPedido.Visible = True
 
         'Aparece el botón verde de Buscar en la parte inferior izquierda, mientras que el de eliminar, sale tapado por 
         'el panel de frFinPedido, así que se soluciona aquí.
@@ -136,24 +136,24 @@ Partial Public Class frmPedidos
 
         'Mostramos el botón de la ayuda y youtube sólo al Admin y al Programador
         If usuarioActual = USUARIO_ADMIN Then
-            cmdAyuda.Visible = VISIBLE
+            cmdAyuda.Visible = True
 
-            cmdYoutube.Visible = VISIBLE
+            cmdYoutube.Visible = True
 
         End If
 
         ' Programmers see the help buttons too, not just the admin.
         If usuarioActual = USUARIO_PROGRAMADOR Then
-            cmdAyuda.Visible = VISIBLE
+            cmdAyuda.Visible = True
 
-            cmdYoutube.Visible = VISIBLE
+            cmdYoutube.Visible = True
         End If
 
     End Sub
 
     'Si el usuario pulsa en el icono de YouTube del formulario, abre el navegador en esta dirección
-    Private Sub OpenHelp(sender As Object, e As EventArgs) Handles cmdYoutube.Click
-        Dim Lanzador = System.Diagnostics.Process.Start("https://www.youtube.com/playlist?list=EXAMPLE_PLAYLIST_ID")
+    Private Sub OpenYoutube(sender As Object, e As EventArgs) Handles cmdYoutube.Click
+        System.Diagnostics.Process.Start(RUTA_YOUTUBE)
     End Sub
 
     Private Sub LoadProveedores()
@@ -162,7 +162,7 @@ Partial Public Class frmPedidos
         Dim contador As Integer = 0
         Dim listaProveedores As New List(Of Object)
 
-        Dim cCountry As Proveedor
+        Dim prov As Proveedor
 
 
         Dim qry As String
@@ -182,10 +182,10 @@ Partial Public Class frmPedidos
 
         While reader.Read
 
-            cCountry = New Proveedor(reader(FLD_PROV_NOMBRE).ToString, reader(FLD_PROV_NOM_EMPRESA).ToString)
+            prov = New Proveedor(reader(FLD_PROV_NOMBRE).ToString, reader(FLD_PROV_NOM_EMPRESA).ToString)
 
-            ' create a new item in the panel and pass cCountry as the value
-            objpanel_Prov = OrderReportHelper.CreateSupplierPanelItem(cCountry, contador)
+            ' create a new item in the panel and pass prov as the value
+            objpanel_Prov = OrderReportHelper.CreateSupplierPanelItem(prov, contador)
 
             ' links the ClickBoton event to SelectProveedorPanel sub
             AddHandler objpanel_Prov.ClickBoton, AddressOf SelectProveedorPanel
@@ -211,8 +211,7 @@ Partial Public Class frmPedidos
 
         End If
 
-        Dim oButton As New ObjetoPanel
-        oButton = CType(e, ObjetoPanel)
+        Dim oButton As ObjetoPanel = CType(e, ObjetoPanel)
         ' Each panel item carries as its Valor the Proveedor built in LoadProveedores, so this
         ' cast holds for every item that panel creates.
         _supplier = CType(oButton.Valor, Proveedor)
@@ -359,10 +358,10 @@ Partial Public Class frmPedidos
 
         fila = gridProductos.Rows(idx)
 
-        frDatosProducto.Visible = VISIBLE
+        frDatosProducto.Visible = True
 
         'Guardamos el código del artículo en una variable para poder recuperarla fácilmente más adelante
-        _currentSupplierId = CType(fila.Cells(FLD_PROD_ID_PRODUCTO).Value, Long)
+        _currentProductId = CType(fila.Cells(FLD_PROD_ID_PRODUCTO).Value, Long)
 
         'Datos básicos de un artículo
         lblNomProducto.Text = IIf(IsDBNull(fila.Cells(FLD_PROD_DESCRIPCION).Value), STRING_VACIO, fila.Cells(FLD_PROD_DESCRIPCION).Value)
@@ -378,7 +377,7 @@ Partial Public Class frmPedidos
         txtCoste.Tag = IIf(IsDBNull(fila.Cells(FLD_PROD_PEDIDO_MIN).Value), STRING_CERO, fila.Cells(FLD_PROD_PEDIDO_MIN).Value)
 
         'Mostramos la imagen del producto (si existe)
-        mostrarImagenEnPanel(picFotoProd, _currentSupplierId)
+        mostrarImagenEnPanel(picFotoProd, _currentProductId)
 
         'Libero memoria
         fila = Nothing

@@ -73,11 +73,6 @@ Public Module FormColoring
     Public Colorer As Redimensionar.Colorear
 End Module
 
-'Valor que deja una instancia compartida al cerrarse su formulario
-Public Module InstanceDefaults
-    Public Const ClosedValue As Object = Nothing
-End Module
-
 'Tablas y valores de la base de datos que leen los pagos
 Public Module BD
     Public Const NOMBRE_TABLA_BANCOS As String = "bancos"
@@ -121,7 +116,7 @@ Public Class Tablas
     Public Class PedidoProveedor
         Public Const nombreTabla As String = "pedidos"
         Public Const estado As String = "recibido"
-        Public Const num_himnario As String = "id"
+        Public Const num_pedido As String = "id"
     End Class
 
 End Class
