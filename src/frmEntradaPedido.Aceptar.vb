@@ -133,7 +133,7 @@ Partial Public Class frmEntradaPedido
             & ",NumeroPedidoProveedor" _
             & ")Values(" & _currentEntryId & ",1,'" _
             & IIf(txtPedido.Text.Length = 0, "PEDIDO " & _currentEntryId, Replace(txtPedido.Text, "'", "''")) & "',0,0," _
-            & "30,getDate(),'" & EmbeddedResources.OrderReportHelper.EmployeePermissions.codigo & "'," & _currentSupplier.codigo & ",'" _
+            & "30,getDate(),'" & OrderReportHelper.EmployeePermissions.codigo & "'," & _currentSupplier.codigo & ",'" _
             & IIf(txtPedido.Text.Length = 0, "PEDIDO " & _currentEntryId, Replace(txtPedido.Text, "'", "''")) & "'"
 
         sSQL = sSQL & ",0)"
@@ -142,7 +142,7 @@ Partial Public Class frmEntradaPedido
             sSQL = "INSERT INTO CABECERASPEDIDOS(CodigoPedido,CodigoPedidoProveedor, FechaPedido,FechaEntrega,CodigoEmpleado,CodigoProveedor,Observaciones)" _
                 & "VALUES(" & _currentEntryId & "," & _currentEntryId & ",'" _
                 & System.DateTime.Now.ToString(_dateFormat) & "',GetDate()"
-            sSQL = sSQL & ",'" & EmbeddedResources.OrderReportHelper.EmployeePermissions.codigo & "'," & _currentSupplier.codigo
+            sSQL = sSQL & ",'" & OrderReportHelper.EmployeePermissions.codigo & "'," & _currentSupplier.codigo
 
             sSQL = sSQL & ",''"
             sSQL = sSQL & ")"
@@ -151,7 +151,7 @@ Partial Public Class frmEntradaPedido
             sSQL = "INSERT INTO PedidosPdtsRecibir(CodigoPedido,CodigoPedidoProveedor, FechaPedido,FechaEntrega,CodigoEmpleado,CodigoProveedor)" _
                 & "VALUES(" & _currentEntryId & "," & _currentEntryId & ",'" _
                 & System.DateTime.Now.ToShortDateString & "', '" & Replace(txtEntrega.Text, "'", "''") & "','" _
-                & EmbeddedResources.OrderReportHelper.EmployeePermissions.codigo & "'" _
+                & OrderReportHelper.EmployeePermissions.codigo & "'" _
                 & "," & _currentSupplier.codigo
             sSQL = sSQL & ")"
 

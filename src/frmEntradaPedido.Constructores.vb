@@ -59,9 +59,9 @@ Partial Public Class frmEntradaPedido
         _calculatingProfit = CBool(BinaryResources.ReadInt32(8164))
         InitializeComponent()
         _database = ConexionBD.ConexionBD.AbrirConexion
-        ' Receives DefaultStringSetting before InitializeLayout may change it for the detected
+        ' Receives ConfigurationName before InitializeLayout may change it for the detected
         ' server.
-        _utilities = New Utilidades.Utilidades1(_database.conexion, StringResources.ReadString(16631), StringResources.ReadString(16652), OrderReportHelper.DefaultStringSetting, Application.StartupPath)
+        _utilities = New Utilidades.Utilidades1(_database.conexion, StringResources.ReadString(16631), StringResources.ReadString(16652), OrderReportHelper.ConfigurationName, Application.StartupPath)
         OrderReportHelper.EmployeePermissions = New PermisosEmpleado.PermisosEmpleado(CStr(BinaryResources.ReadInt32(8168)), StringResources.ReadString(16673))
 
 
@@ -101,9 +101,9 @@ Partial Public Class frmEntradaPedido
         ' The connection string is uppercased here, so these markers must be uppercase. The first
         ' match wins, and if neither matches, the earlier setting stays.
         If UCase(_database.conexion.ConnectionString).Contains(StringResources.ReadString(2914)) Then
-            OrderReportHelper.DefaultStringSetting = StringResources.ReadString(2955)
+            OrderReportHelper.ConfigurationName = StringResources.ReadString(2955)
         ElseIf UCase(_database.conexion.ConnectionString).Contains(StringResources.ReadString(2984)) Then
-            OrderReportHelper.DefaultStringSetting = StringResources.ReadString(3031)
+            OrderReportHelper.ConfigurationName = StringResources.ReadString(3031)
         End If
 
     End Sub

@@ -64,12 +64,12 @@ Partial Public Class frmEntradaPedido
                                                     " AND " & Tablas.EntradaMercancia.cod_articulo & "=" & codigoArticulo &
                                                     " AND " & Tablas.EntradaMercancia.unidades & "=" & Str(unidades))
 
-        Dim unidadesSolicitadasPedido As Double = 0
         Dim unidadesPedidas As Double = 0
+        Dim unidadesRecibidas As Double = 0
 
         Dim sql_lineapedido As String = _
                   "SELECT " & Tablas.LineaPedido.unidades_pedidas & "," &
-                   Tablas.LineaPedido.unidades_solicitadas & " FROM " & Tablas.LineaPedido.nombreTabla &
+                   Tablas.LineaPedido.unidades_recibidas & " FROM " & Tablas.LineaPedido.nombreTabla &
                    " WHERE " & Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentOrderId &
                    " AND " & Tablas.LineaPedido.cod_articulo & "=" & codigoArticulo
         Dim dr As DataTableReader = _database.ConsultaBD_DataTableReader(sql_lineapedido)
@@ -77,21 +77,21 @@ Partial Public Class frmEntradaPedido
         ' The order's line of the deleted entry's product. With no line, both quantities stay 0 and 0
         ' is written back.
         If dr.Read Then
-            unidadesSolicitadasPedido = IIf(IsDBNull(dr(Tablas.LineaPedido.unidades_pedidas)),
+            unidadesPedidas = IIf(IsDBNull(dr(Tablas.LineaPedido.unidades_pedidas)),
                                    0, dr(Tablas.LineaPedido.unidades_pedidas))
-            unidadesPedidas = IIf(IsDBNull(dr(Tablas.LineaPedido.unidades_solicitadas)),
-                                   0, dr(Tablas.LineaPedido.unidades_solicitadas))
+            unidadesRecibidas = IIf(IsDBNull(dr(Tablas.LineaPedido.unidades_recibidas)),
+                                   0, dr(Tablas.LineaPedido.unidades_recibidas))
         End If
 
 
         _database.Update_BD_Local(Tablas.LineaPedido.nombreTabla,
-                            Tablas.LineaPedido.unidades_pedidas & "=" & Str(unidadesSolicitadasPedido) & ", " &
-                            Tablas.LineaPedido.unidades_solicitadas & "=" & Str(unidadesPedidas),
+                            Tablas.LineaPedido.unidades_pedidas & "=" & Str(unidadesPedidas) & ", " &
+                            Tablas.LineaPedido.unidades_recibidas & "=" & Str(unidadesRecibidas),
                               Tablas.LineaPedido.num_pedido_proveedor & "=" & _currentOrderId &
                               " AND " & Tablas.LineaPedido.cod_articulo & "=" & codigoArticulo)
 
 
-        _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla, Tablas.PedidoProveedor.estado & "=" & Str(unidadesSolicitadasPedido),
+        _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla, Tablas.PedidoProveedor.recibido & "=" & Str(unidadesPedidas),
                                Tablas.PedidoProveedor.num_pedido & "=" & _currentOrderId)
 
     End Sub
@@ -102,7 +102,7 @@ Partial Public Class frmEntradaPedido
     End Sub
 
     ''' <summary>
-    ''' Stores the summed units of the order's remaining entries in estado. Example: entries of 4
+    ''' Stores the summed units of the order's remaining entries in recibido. Example: entries of 4
     ''' and 6.5 units give 10.5. With no entries, SUM returns NULL and 0 is stored. Str writes the
     ''' number with a point whatever the culture.
     ''' </summary>
@@ -118,7 +118,7 @@ Partial Public Class frmEntradaPedido
         End If
 
         _database.Update_BD_Local(Tablas.PedidoProveedor.nombreTabla,
-                                Tablas.PedidoProveedor.estado & "=" & Str(cantidad),
+                                Tablas.PedidoProveedor.recibido & "=" & Str(cantidad),
                                 Tablas.PedidoProveedor.num_pedido & "=" & _currentOrderId)
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class frmEntradaPedido
         Dim coste As Double = CDbl(txtCoste.Text)
         If If(OrderReportHelper.DefaultBoolSetting, 1, 0) = BinaryResources.ReadInt32(7732) Then
             coste /= BinaryResources.ReadDouble(7736) + ReadCost(codProducto) / BinaryResources.ReadDouble(7744)
-            coste = Math.Round(coste, OrderReportHelper.DefaultIntSetting, CType(BinaryResources.ReadInt32(7752), MidpointRounding))
+            coste = Math.Round(coste, OrderReportHelper.DecimalPlaces, CType(BinaryResources.ReadInt32(7752), MidpointRounding))
         End If
         Dim sqlInsert As String = ""
         sqlInsert = sqlInsert & StringResources.ReadString(15164) & codProducto & StringResources.ReadString(12120)

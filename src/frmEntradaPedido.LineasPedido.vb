@@ -146,7 +146,7 @@ Partial Public Class frmEntradaPedido
         lblTotal.Text = FormatNumber(unidadesFinales * coste, cDecimalesRedondeoPrecios, TriState.True, TriState.True, TriState.True)
         lblTotal.Tag = conIva
         txtCoste.Tag = porcIva
-        txtPrecio.Text = FormatNumber(precio, OrderReportHelper.DefaultIntSetting, TriState.True, TriState.True, TriState.True)
+        txtPrecio.Text = FormatNumber(precio, OrderReportHelper.DecimalPlaces, TriState.True, TriState.True, TriState.True)
         txtObservaciones.Text = ""
         ' The timer grows the panel and moves focus to the units box when it finishes.
         tmrBajaDatosProd.Enabled = True
@@ -175,7 +175,7 @@ Partial Public Class frmEntradaPedido
         End If
         Dim comprobacion As New Comprobaciones.Comprobaciones
         ' The checker's returned character replaces the typed one.
-        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DefaultIntSetting)
+        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DecimalPlaces)
     End Sub
 
     Private Sub HandleCostKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCoste.KeyPress
@@ -184,7 +184,7 @@ Partial Public Class frmEntradaPedido
             Exit Sub
         End If
         Dim comprobacion As New Comprobaciones.Comprobaciones
-        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DefaultIntSetting)
+        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DecimalPlaces)
     End Sub
 
     Private Sub HandleAcceptKeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPrecio.KeyPress
@@ -193,7 +193,7 @@ Partial Public Class frmEntradaPedido
             Exit Sub
         End If
         Dim comprobacion As New Comprobaciones.Comprobaciones
-        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DefaultIntSetting)
+        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DecimalPlaces)
     End Sub
 
     Public Sub CargarProductosPedidos()

@@ -60,12 +60,12 @@ Partial Public Class frmEntradaPedido
 
         ' The video button sits on the same spot as the help button.
         Me.cmdYoutube.Location = Me.cmdAyuda.Location
-        If OrderReportHelper.DefaultStringSetting = "2955" Then
+        If OrderReportHelper.ConfigurationName = "2955" Then
             Me.cmdAyuda.Visible = False
             Me.cmdYoutube.Visible = False
         End If
 
-        If OrderReportHelper.DefaultStringSetting = "ProyectoDemo" Then
+        If OrderReportHelper.ConfigurationName = "ProyectoDemo" Then
             Me.cmdAyuda.Visible = False
             Me.cmdYoutube.Visible = False
         End If
@@ -248,9 +248,9 @@ Partial Public Class frmEntradaPedido
 
             Me.lblNumPedido.Text = Me.txtPedido.Text
             Me.lblFecha.Text = Me.gridPedidos.CurrentRow.Cells("fechentrada").Value
-            ' Uses DefaultIntSetting decimals, with a leading zero, no parentheses and no digit
+            ' Uses DecimalPlaces decimals, with a leading zero, no parentheses and no digit
             ' grouping.
-            Me.lblImporte.Text = FormatNumber(Me.gridPedidos.CurrentRow.Cells("AServir").Value, OrderReportHelper.DefaultIntSetting, TriState.True, TriState.False, TriState.False)
+            Me.lblImporte.Text = FormatNumber(Me.gridPedidos.CurrentRow.Cells("AServir").Value, OrderReportHelper.DecimalPlaces, TriState.True, TriState.False, TriState.False)
             Me.frDetallesPedido.Top = Me.frDatosProducto.Top
 
             Me.frInfoPedido.Size = Me.frPedidos.Size

@@ -168,7 +168,7 @@ Partial Public Class frmHistorico
 
         lblNumero.Text = _currentOrderId
         lblFecha.Text = Format(_currentOrderDate, "dd/MM/yyyy")
-        lblImporte.Text = FormatNumber(fila.Cells("Importe").Value, OrderReportHelper.DefaultIntSetting, TriState.True, TriState.False, TriState.False)
+        lblImporte.Text = FormatNumber(fila.Cells("Importe").Value, OrderReportHelper.DecimalPlaces, TriState.True, TriState.False, TriState.False)
         lblProveedor.Text = _currentOrderSupplier.nombre
 
         'Con el panel de detalles abierto, este muestra el pedido elegido
@@ -190,8 +190,8 @@ Partial Public Class frmHistorico
 
         Dim totales As DataTable = ConsultarSQL(_database, "SELECT precio, recibido FROM pedidos WHERE id = @p0", _currentOrderId)
         If totales.Rows.Count > 0 Then
-            txtTotalPedido.Text = FormatNumber(totales.Rows(0)("precio"), OrderReportHelper.DefaultIntSetting)
-            txtTotalEntrega.Text = FormatNumber(totales.Rows(0)("recibido"), OrderReportHelper.DefaultIntSetting)
+            txtTotalPedido.Text = FormatNumber(totales.Rows(0)("precio"), OrderReportHelper.DecimalPlaces)
+            txtTotalEntrega.Text = FormatNumber(totales.Rows(0)("recibido"), OrderReportHelper.DecimalPlaces)
         End If
 
         If frEstadoPedido.Visible Then Exit Sub

@@ -12,8 +12,8 @@ Partial Public Class frmPagosPendientes
         _connection = _bd
         _utilities = _ut
         _dateFormat = "yyyy-MM-dd"
-        AddHandler Me.Load, AddressOf OnFormLoad2
-        AddHandler Me.FormClosing, AddressOf OnFormClosingResetFilter
+        AddHandler Me.Load, AddressOf OnFormLoad
+        AddHandler Me.FormClosing, AddressOf OnFormClosingClearInstance
     End Sub
 
 End Class

@@ -19,7 +19,6 @@ Partial Class frmPagosPendientes
     Friend WithEvents cmd_Salir As System.Windows.Forms.Button
     Friend WithEvents fr_cabecera As System.Windows.Forms.Panel
     Friend WithEvents lblTitulo As System.Windows.Forms.Label
-    Friend WithEvents codProveedor As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cbFPago As System.Windows.Forms.ComboBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents dtpFecha As System.Windows.Forms.DateTimePicker

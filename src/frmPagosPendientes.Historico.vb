@@ -31,13 +31,13 @@ Partial Public Class frmPagosPendientes
         Me.Close()
     End Sub
 
-    Private Sub OnFormClosingResetFilter(sender As Object, e As FormClosingEventArgs)
+    Private Sub OnFormClosingClearInstance(sender As Object, e As FormClosingEventArgs)
         _cachedInstance = Nothing
     End Sub
 
-    Private Sub OnFormLoad2(sender As Object, e As EventArgs)
+    Private Sub OnFormLoad(sender As Object, e As EventArgs)
 
-        _currentUserId = ReadRemittanceCounter()
+        _currentRemittanceId = ReadRemittanceCounter()
         ' The start date must be set before the history query runs, because that query reads its
         ' range from dtpDesde; the default covers the last six months.
         dtpDesde.Value = Date.Now.AddMonths(-6)
@@ -73,8 +73,8 @@ Partial Public Class frmPagosPendientes
                 strSql = strSql & " and tienda=" & _connection.tienda
             End If
         End If
-        Dim dtBancos As DataTable = _connection.ConsultaBD_DataTable(strSql)
-        cbFPago.DataSource = dtBancos
+        Dim dtFormasPago As DataTable = _connection.ConsultaBD_DataTable(strSql)
+        cbFPago.DataSource = dtFormasPago
         cbFPago.ValueMember = "id"
         cbFPago.DisplayMember = "nombre"
     End Sub

@@ -9,7 +9,7 @@ Partial Public Class frmPagosPendientes
 
     Private _dateFormat As String
     Private _connection As ConexionBD.ConexionBD
-    Private _currentUserId As Long
+    Private _currentRemittanceId As Long
 
     Private Sub LoadPaymentForm()
 
@@ -48,7 +48,7 @@ Partial Public Class frmPagosPendientes
 
         pendiente = total - subtotal
 
-        lblPendientePago.Text = FormatNumber(pendiente, OrderReportHelper.DefaultIntSetting, CType(BinaryResources.ReadInt32(15576), TriState), CType(BinaryResources.ReadInt32(15580), TriState), CType(BinaryResources.ReadInt32(15584), TriState))
+        lblPendientePago.Text = FormatNumber(pendiente, OrderReportHelper.DecimalPlaces, CType(BinaryResources.ReadInt32(15576), TriState), CType(BinaryResources.ReadInt32(15580), TriState), CType(BinaryResources.ReadInt32(15584), TriState))
 
         lblTituloPagos.Text = StringResources.ReadString(29250) & gridHistorico.CurrentRow.Cells(StringResources.ReadString(6837)).Value & StringResources.ReadString(11346) & gridHistorico.CurrentRow.Cells(StringResources.ReadString(9625)).Value & StringResources.ReadString(11351)
 
@@ -119,11 +119,9 @@ Partial Public Class frmPagosPendientes
         sqlPago &= StringResources.ReadString(29304) & cbFPago.SelectedValue & StringResources.ReadString(12120)
         sqlPago &= StringResources.ReadString(13165) & CDbl(txtImporte.Text) & StringResources.ReadString(12120)
         sqlPago &= StringResources.ReadString(29325) & cbBancos.SelectedValue & StringResources.ReadString(12120)
-        sqlPago &= StringResources.ReadString(29338) & _currentUserId & StringResources.ReadString(12120)
+        sqlPago &= StringResources.ReadString(29338) & _currentRemittanceId & StringResources.ReadString(12120)
 
-        Dim control As Integer
-
-        control = _connection.Insert_BD_Local(StringResources.ReadString(12558), sqlPago, "")
+        _connection.Insert_BD_Local(StringResources.ReadString(12558), sqlPago, "")
 
         LoadPaymentHistory()
         UpdateRemittanceView()
@@ -158,8 +156,7 @@ Partial Public Class frmPagosPendientes
     Private Sub HighlightControlYellow(sender As Object, e As EventArgs) Handles txtImporte.GotFocus, cbFPago.GotFocus,
                                                                         dtpFecha.GotFocus, cbBancos.GotFocus
 
-        Dim obj As Object = sender
-        CallByName(obj, StringResources.ReadString(11577), CallType.Set, Color.Yellow)
+        CallByName(sender, StringResources.ReadString(11577), CallType.Set, Color.Yellow)
 
     End Sub
 
@@ -169,7 +166,7 @@ Partial Public Class frmPagosPendientes
             If txtImporte.Text.Length > BinaryResources.ReadInt32(15704) Then SavePayment(cmdAceptar, Nothing)
         Else
             Dim comprobar As New Comprobaciones.Comprobaciones
-            e.KeyChar = comprobar.textoNumerico(e.KeyChar, txtImporte, OrderReportHelper.DefaultIntSetting)
+            e.KeyChar = comprobar.textoNumerico(e.KeyChar, txtImporte, OrderReportHelper.DecimalPlaces)
         End If
 
     End Sub
@@ -177,8 +174,7 @@ Partial Public Class frmPagosPendientes
     Private Sub HighlightControlWhite(sender As Object, e As EventArgs) Handles txtImporte.LostFocus, cbFPago.LostFocus,
                                                                         dtpFecha.LostFocus, cbBancos.LostFocus
 
-        Dim obj As Object = sender
-        CallByName(obj, StringResources.ReadString(29586), CallType.Set, Color.White)
+        CallByName(sender, StringResources.ReadString(29586), CallType.Set, Color.White)
 
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public Class frmPagosPendientes
         cbBancos.SelectedValue = idBanco
         dtpFecha.Value = fecha
         cbFPago.SelectedValue = idFP
-        txtImporte.Text = FormatNumber(importe, OrderReportHelper.DefaultIntSetting)
+        txtImporte.Text = FormatNumber(importe, OrderReportHelper.DecimalPlaces)
         txtImporte.ReadOnly = True
         cmdAceptar.Visible = False
         cmdCancelar.Visible = False
@@ -33,7 +33,7 @@ Partial Public Class frmPagosPendientes
         lop.X = Me.Left + dif
         lop.Y = Me.Top - dif + (Me.Height - Me.ClientSize.Height) + Me.fr_botones.Top
         Dim mR As New MostrarReport(lop, Me.fr_botones.Size)
-        mR.ImprimirRemesa(_connection, _currentUserId, DateTime.Now)
+        mR.ImprimirRemesa(_connection, _currentRemittanceId, DateTime.Now)
     End Sub
 
     ''' <summary>
@@ -52,25 +52,25 @@ Partial Public Class frmPagosPendientes
         If rR.Read Then
             idRet = CLng(rR("IdRemesa"))
         Else
-            Dim i As Integer = _connection.Insert_BD_Local("RemesasAbonos", "FechaCierre", "")
+            _connection.Insert_BD_Local("RemesasAbonos", "FechaCierre", "")
         End If
         Return idRet
     End Function
     Private Sub UpdateRemittanceView()
-        ' _currentUserId holds the batch id used by every query here.
-        lblNumRemesa.Text = CStr(_currentUserId)
+        ' _currentRemittanceId holds the batch id used by every query here.
+        lblNumRemesa.Text = CStr(_currentRemittanceId)
 
-        LoadPayments()
+        LoadRemittancePayments()
     End Sub
 
-    Private Sub LoadPayments()
+    Private Sub LoadRemittancePayments()
         Dim cons As String
         cons = "SELECT rp.IdPago, p.IdPedido, c.Nombre, p.FchPedido, p.IdCliente," _
                & "rp.Importe, rp.DetallePago " _
                & "FROM Remesas_Pagos rp " _
                & "INNER JOIN Pagos p ON rp.IdPago = p.idPago INNER JOIN Clientes c ON p.idCliente = c.CodCliente " _
                & "INNER JOIN RemesasAbonos ra ON rp.IdRemesa = ra.IdRemesa " _
-               & "WHERE ra.IdRemesa = " & CStr(_currentUserId)
+               & "WHERE ra.IdRemesa = " & CStr(_currentRemittanceId)
         ' The search filter is added only for a positive idCliente, and the tienda filter only
         ' inside it.
         If _connection.idCliente > 0 Then
@@ -94,13 +94,13 @@ Partial Public Class frmPagosPendientes
         ' SUM over zero rows gives DBNull, which CDbl cannot convert, so the total stays 0 for an
         ' empty grid.
         If dT.Rows.Count > 0 Then tot = CDbl(dT.Compute("SUM(Importe)", ""))
-        lblTotalRemesa.Text = FormatNumber(tot, OrderReportHelper.DefaultIntSetting)
+        lblTotalRemesa.Text = FormatNumber(tot, OrderReportHelper.DecimalPlaces)
     End Sub
     ''' <summary>
     ''' Runs on cmdNuevaRemesa.Click. It advances the batch number, then reloads the grid for it.
     ''' </summary>
-    Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles cmdNuevaRemesa.Click
-        Me._currentUserId = IncrementRemittanceCounter()
+    Private Sub NewRemittanceClick(sender As Object, e As EventArgs) Handles cmdNuevaRemesa.Click
+        Me._currentRemittanceId = IncrementRemittanceCounter()
         Me.UpdateRemittanceView()
     End Sub
 
@@ -122,19 +122,15 @@ Partial Public Class frmPagosPendientes
             idRet = CLng(rR("IdRemesa") + 1)
             _connection.Update_BD_Local("RemesasAbonos", "IdRemesa = '" & CStr(idRet) & "'", "FechaCierre is NULL")
         Else
-            Dim i As Integer = _connection.Insert_BD_Local("RemesasAbonos", "FechaCierre", "")
+            _connection.Insert_BD_Local("RemesasAbonos", "FechaCierre", "")
         End If
         Return idRet
     End Function
 
-    Private Sub HandlePlaceholderEvent(sender As Object, e As EventArgs)
-
-    End Sub
-
     ''' <summary>
     ''' Button3 is shown and hidden together with cmdNuevoPago.
     ''' </summary>
-    Private Sub SyncPrintButtonVisibility(sender As Object, e As EventArgs) Handles cmdNuevoPago.VisibleChanged
+    Private Sub SyncNewPaymentButtonVisibility(sender As Object, e As EventArgs) Handles cmdNuevoPago.VisibleChanged
         Me.Button3.Visible = Me.cmdNuevoPago.Visible
     End Sub
 
@@ -156,10 +152,10 @@ Partial Public Class frmPagosPendientes
                     Dim idCliente As Long = CLng(gridRemesa.CurrentRow.Cells.Item("IdCliente").Value)
                     ' The delete matches payment, customer and current batch, so the same payment
                     ' in another batch is kept.
-                    Dim i As Integer = _connection.Delete_BD_Local("Remesas_Pagos",
-                                                             "IdPago = " & CStr(idPago) &
-                                                             " AND IdCliente = " & CStr(idCliente) &
-                                                             " AND IdRemesa = " & CStr(_currentUserId))
+                    _connection.Delete_BD_Local("Remesas_Pagos",
+                                               "IdPago = " & CStr(idPago) &
+                                               " AND IdCliente = " & CStr(idCliente) &
+                                               " AND IdRemesa = " & CStr(_currentRemittanceId))
                     ' Reloads the grid and total so the removed payment drops out of the batch
                     ' sum.
                     Me.UpdateRemittanceView()
@@ -175,11 +171,11 @@ Partial Public Class frmPagosPendientes
         If Me.Button4.Tag = 5 Then
             Me.Button4.Tag = 1
             Me.Button4.Text = "Compactar"
-            Dim i As Integer = Filtrar_DataGridView(0)
+            Filtrar_DataGridView(False)
         Else
             Me.Button4.Tag = 5
             Me.Button4.Text = "Descompactar"
-            Dim i As Integer = Filtrar_DataGridView(1)
+            Filtrar_DataGridView(True)
         End If
     End Sub
 

@@ -227,7 +227,7 @@ Partial Public Class frmPedidos
             Exit Sub
         End If
         Dim comprobacion As New Comprobaciones.Comprobaciones
-        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DefaultIntSetting)
+        e.KeyChar = comprobacion.textoNumerico(e.KeyChar, sender, OrderReportHelper.DecimalPlaces)
     End Sub
 
     'Coste: sólo números; Return pide la línea

@@ -48,7 +48,7 @@ Partial Public Class frmPedidos
 
         _database = AbrirConexion()
 
-        _utilities = New Utilidades1(_database.conexion, RUTA_FICHERO_LOG, RUTA_FICHERO_ERR, OrderReportHelper.DefaultStringSetting, Application.StartupPath)
+        _utilities = New Utilidades1(_database.conexion, RUTA_FICHERO_LOG, RUTA_FICHERO_ERR, OrderReportHelper.ConfigurationName, Application.StartupPath)
 
         'Comprueba los permisos del empleado en cuestión
         OrderReportHelper.EmployeePermissions = New PermisosEmpleado.PermisosEmpleado(MisPermisosNombres.GESTION_PEDIDOS_VENTAS, "")

@@ -108,14 +108,14 @@ Public Class Tablas
     Public Class LineaPedido
         Public Const nombreTabla As String = "lineasPedido"
         Public Const unidades_pedidas As String = "cantidad"
-        Public Const unidades_solicitadas As String = "recibidas"
+        Public Const unidades_recibidas As String = "recibidas"
         Public Const num_pedido_proveedor As String = "pedido"
         Public Const cod_articulo As String = "producto"
     End Class
 
     Public Class PedidoProveedor
         Public Const nombreTabla As String = "pedidos"
-        Public Const estado As String = "recibido"
+        Public Const recibido As String = "recibido"
         Public Const num_pedido As String = "id"
     End Class
 

@@ -66,7 +66,7 @@ Public Class HistoricoTests
         Pulsar(f.cmdVer)
         ClicCelda(f.gridHistorico, "Pedido", Array.IndexOf(Pedidos(), 8L))
         Assert.Equal(0, f.gridPedido.Rows.Count)
-        Assert.Equal(FormatNumber(22, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.txtTotalPedido.Text)
+        Assert.Equal(FormatNumber(22, OrderReportHelper.DecimalPlaces), f.txtTotalPedido.Text)
     End Sub
 
     <Fact>

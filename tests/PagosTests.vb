@@ -41,7 +41,7 @@ Public Class PagosTests
         Assert.Equal(1, f.cbFPago.Items.Count)
         Assert.Equal("3", f.lblNumRemesa.Text)
         Assert.Equal(2, f.gridRemesa.Rows.Count)
-        Assert.Equal(FormatNumber(70, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.lblTotalRemesa.Text)
+        Assert.Equal(FormatNumber(70, OrderReportHelper.DecimalPlaces), f.lblTotalRemesa.Text)
     End Sub
 
     <Fact>
@@ -98,7 +98,7 @@ Public Class PagosTests
         Responder("frmConfirmacion", DialogResult.OK)
         ClicCelda(f.gridRemesa, "IdPedido", 0)
         Assert.Equal(1, f.gridRemesa.Rows.Count)
-        Assert.Equal(FormatNumber(20, EmbeddedResources.OrderReportHelper.DefaultIntSetting), f.lblTotalRemesa.Text)
+        Assert.Equal(FormatNumber(20, OrderReportHelper.DecimalPlaces), f.lblTotalRemesa.Text)
     End Sub
 
     <Fact>

@@ -125,7 +125,7 @@ Public Class PedidosTests
         Dim id As Long = Consultar(bd, "SELECT id FROM pedidos")
         Dim carpeta As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "correo-pruebas")
         If IO.Directory.Exists(carpeta) Then IO.Directory.Delete(carpeta, True)
-        EmbeddedResources.OrderReportHelper.PrintAndSendOrder(bd, Utilidades(bd), id, New Proveedor(1, "Harinas del Sur"), "ventas@harinas.test", "Ana", Point.Empty, f.fr_botones.Size)
+        OrderReportHelper.PrintAndSendOrder(bd, Utilidades(bd), id, New Proveedor(1, "Harinas del Sur"), "ventas@harinas.test", "Ana", Point.Empty, f.fr_botones.Size)
         Dim correo As String = IO.File.ReadAllText(IO.Directory.GetFiles(carpeta, "*.eml").Single())
         Assert.Contains("To: ventas@harinas.test", correo)
         Assert.Contains("content-disposition: attachment", correo.ToLower())

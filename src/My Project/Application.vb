@@ -6,7 +6,7 @@ Namespace My
 
         Protected Overrides Sub OnCreateMainForm()
             Dim bd As ConexionBD.ConexionBD = ConexionBD.ConexionBD.AbrirConexion()
-            Dim ut As New Utilidades.Utilidades1(bd.conexion, RUTA_FICHERO_LOG, RUTA_FICHERO_ERR, EmbeddedResources.OrderReportHelper.DefaultStringSetting, System.Windows.Forms.Application.StartupPath)
+            Dim ut As New Utilidades.Utilidades1(bd.conexion, RUTA_FICHERO_LOG, RUTA_FICHERO_ERR, OrderReportHelper.ConfigurationName, System.Windows.Forms.Application.StartupPath)
             Dim permisos As New PermisosEmpleado.PermisosEmpleado(MisPermisosNombres.GESTION_PEDIDOS_VENTAS, "")
             Me.MainForm = CrearPantalla(If(CommandLineArgs.Count > 0, CommandLineArgs(0), "pedidos"), bd, ut, permisos)
         End Sub

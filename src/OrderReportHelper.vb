@@ -1,24 +1,21 @@
 Imports Pedidos
 Imports Utilidades
 Imports PanelTactil
-Namespace Global.EmbeddedResources
+Imports EmbeddedResources
 Module OrderReportHelper
 
-    Public Const ConstantOne As Integer = 1
-    Public Const ConstantThree As Integer = 3
-    Public Const ConstantFour As Integer = 4
-    Public Const ConstantTen As Integer = 10
+    Public Const FileCheckAttempts As Integer = 3
+    Public Const ButtonColorCount As Integer = 4
+    Public Const MissingEmailLength As Integer = 10
 
     Public EmployeePermissions As PermisosEmpleado.PermisosEmpleado
-    Public StoredIntegerOne As Integer
-    Public StoredIntegerTwo As Integer
     Public LoadedTextValue As String
     ''' <summary>
     ''' These resource defaults stand until LoadSettings finds a settings row.
     ''' </summary>
     Public DefaultBoolSetting As Boolean = BinaryResources.ReadInt32(21116) <> 0
-    Public DefaultIntSetting As Integer = BinaryResources.ReadInt32(21120)
-    Public DefaultStringSetting As String = StringResources.ReadString(6850)
+    Public DecimalPlaces As Integer = BinaryResources.ReadInt32(21120)
+    Public ConfigurationName As String = StringResources.ReadString(6850)
 
     Public Sub LoadSettings(ByVal conectBD As ConexionBD.ConexionBD)
         Dim sql = StringResources.ReadString(41685)
@@ -29,7 +26,7 @@ Module OrderReportHelper
             ' The boolean is taken from the row as is.
             LoadedTextValue = IIf(IsDBNull(c(StringResources.ReadString(7157))), "", c(StringResources.ReadString(7157)))
             If Not IsDBNull(c(StringResources.ReadString(41804))) Then
-                DefaultIntSetting = c(StringResources.ReadString(41804))
+                DecimalPlaces = c(StringResources.ReadString(41804))
             End If
             DefaultBoolSetting = c(StringResources.ReadString(41829))
         End If
@@ -42,13 +39,13 @@ Module OrderReportHelper
         n.ColorMarcoBoton = Color.Silver
         ' Mod 4 cycles through the four grey shades so neighbouring buttons differ. For example,
         ' index 6 gives 2, which is Gainsboro.
-        n.ColorBoton = GetButtonColor(i Mod 4)
+        n.ColorBoton = GetButtonColor(i Mod ButtonColorCount)
         n.AlineacionTextoLabel = ContentAlignment.MiddleCenter
         n.ColorLetraLabel = Color.WhiteSmoke
         n.ModoTamañoImagenPictureBox = PictureBoxSizeMode.Zoom
         n.FuenteTextoBoton = New Font("Verdana", 8.25, FontStyle.Regular)
         n.TextoBoton = o.nombre
-        CType(n, Control).Anchor = AnchorStyles.Bottom
+        n.Anchor = AnchorStyles.Bottom
         ' The supplier object rides on the button so a tap can recover it.
         n.Valor = o
         Return n
@@ -70,7 +67,7 @@ Module OrderReportHelper
     Friend Sub PrintAndSendOrder(ByVal conectBD As ConexionBD.ConexionBD, ByVal utilidades As Utilidades1, ByVal mCabecera As Long, ByVal proveedor As Pedidos.Proveedor, ByVal strEmail As String, ByVal nombreContacto As String, ByVal lugarEspera As Point, ByVal tamEsp As Size)
         ' Addresses of ten characters or fewer count as missing. The user gets a message instead,
         ' and no report is built, sent or marked.
-        If strEmail.Length > ConstantTen Then
+        If strEmail.Length > MissingEmailLength Then
             Dim sPathFichero As String = Application.StartupPath & StringResources.ReadString(41862) & LoadedTextValue & StringResources.ReadString(41879) & CStr(mCabecera) & StringResources.ReadString(41882)
 
             ' If the previous report file cannot be deleted, the catch switches to a name with
@@ -89,8 +86,8 @@ Module OrderReportHelper
                 Dim r As New Pedidos.MostrarReport(lugarEspera, tamEsp)
                 r.ImprimirPedido(conectBD, mCabecera, proveedor.nombre, GetOrderNote(conectBD, proveedor.codigo), Date.Now, False.ToString, False, sPathFichero)
                 Dim n As Long = 0
-                While n < ConstantThree And Not IO.File.Exists(sPathFichero)
-                    n += ConstantOne
+                While n < FileCheckAttempts And Not IO.File.Exists(sPathFichero)
+                    n += 1
                 End While
                 If IO.File.Exists(sPathFichero) Then
                     ' Both mail services get the same fields; the flag only decides which one
@@ -118,7 +115,7 @@ Module OrderReportHelper
 
                 ' Runs after the send branch whether or not the file exists, so the order is
                 ' marked once generation has been attempted.
-                Dim num As Integer = conectBD.Update_BD_Local(StringResources.ReadString(13257), StringResources.ReadString(41896), StringResources.ReadString(13307) & CStr(mCabecera))
+                conectBD.Update_BD_Local(StringResources.ReadString(13257), StringResources.ReadString(41896), StringResources.ReadString(13307) & CStr(mCabecera))
             End If
         Else
             MsgBox(StringResources.ReadString(41915) & proveedor.nombre & StringResources.ReadString(41942), MsgBoxStyle.Information, StringResources.ReadString(42049))
@@ -174,4 +171,3 @@ Module OrderReportHelper
     End Function
 
 End Module
-End Namespace
