@@ -36,7 +36,7 @@ Partial Public Class frmPedidos
         'Comprueba los permisos del empleado en cuestión
         OrderReportHelper.EmployeePermissions = _empAcceso
 
-        'Ya se ha insertado DatosProducto un cliente, se puede configurar el formulario
+        'Ya se ha insertado un cliente, se puede configurar el formulario
         configurarForm()
 
     End Sub
@@ -53,7 +53,7 @@ Partial Public Class frmPedidos
         'Comprueba los permisos del empleado en cuestión
         OrderReportHelper.EmployeePermissions = New PermisosEmpleado.PermisosEmpleado(MisPermisosNombres.GESTION_PEDIDOS_VENTAS, "")
 
-        'Ya se ha insertado DatosProducto un cliente, se puede configurar el formulario
+        'Ya se ha insertado un cliente, se puede configurar el formulario
         configurarForm()
 
     End Sub
@@ -87,7 +87,7 @@ Partial Public Class frmPedidos
             configurarParaNuevoPedido()
         End If
 
-        'Animamos el label del pie (que indica que se ha acabado DatosProducto hacer el pedido) para llamar la atención
+        'Animamos el label del pie (que indica que se ha acabado de hacer el pedido) para llamar la atención
         frFinPedido.BackColor = Color.Maroon
         Label17.ForeColor = Color.White
         Label18.ForeColor = Color.White
@@ -285,7 +285,7 @@ Partial Public Class frmPedidos
         Dim f As frmPrincipal = frmPrincipal.Instance(_database, _utilities, OrderReportHelper.EmployeePermissions, esPedido:=IS_TRUE_INTEGER)
         If f.ShowDialog = DialogResult.OK Then
 
-            'Hemos graccedido DatosProducto algo
+            'Hemos grabado algo
             LoadProveedores()
             ' The panel is reloaded so a newly added supplier appears, and the current supplier is
             ' cleared so the user picks it again.
