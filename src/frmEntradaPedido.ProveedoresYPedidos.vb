@@ -163,21 +163,7 @@ Partial Public Class frmEntradaPedido
     End Sub
 
     Private Sub OpenHelp(sender As Object, e As EventArgs) Handles cmdAyuda.Click
-        ' The file name is the title with " - " removed, in lower case. For example, "Entrada -
-        ' Pedido" becomes "entradapedido.pdf".
-        If IO.File.Exists(Application.StartupPath & LOCAL_AYUDA_10 & LCase(Replace(lblTitulo.Text, " - ", "", 1, -1, CompareMethod.Binary)) & ".pdf") Then
-            System.Diagnostics.Process.Start(Application.StartupPath & LOCAL_AYUDA_10 & LCase(Replace(lblTitulo.Text, " - ", "", 1, -1, CompareMethod.Binary)) & ".pdf")
-        Else
-            ' Six slots, of which str(5) stays Nothing. String.Concat treats it as empty.
-            Dim str As String() = New String(5) {}
-            str(0) = "No se encuentra el fichero "
-            str(1) = LCase(Replace(lblTitulo.Text, " - ", "", 1, -1, CompareMethod.Binary))
-            str(2) = ".pdf en el directorio "
-            str(3) = Application.StartupPath
-            str(4) = LOCAL_AYUDA_10
-            MsgBox(String.Concat(str), MsgBoxStyle.Information, TITLE_APP)
-        End If
-
+        AbrirAyuda(lblTitulo.Text)
     End Sub
 
 #Region "Mostrar informacion del pedido seleccionado"
